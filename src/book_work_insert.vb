@@ -1,0 +1,3 @@
+Partial Public Class book_work_insert
+
+End Class
