@@ -279,10 +279,10 @@ Public Class marciso
         ' "##$a7-111$bCNY20@", which is 17 units, so the entry is "010001700000".
         marc010len = Right("00000" & marc010len, 4)
         marc010str = "010" & marc010len & "00000"
-        Dim marc010(1) As String
-        marc010(0) = marc010data
-        marc010(1) = marc010str
-        Return marc010
+        Dim marc010_array(1) As String
+        marc010_array(0) = marc010data
+        marc010_array(1) = marc010str
+        Return marc010_array
     End Function
     Public Function marc001(ByVal d As String) As String()
         ' The year is taken from the local clock at the time of the call.
@@ -295,10 +295,10 @@ Public Class marciso
         Dim marc001len As String = lenint.ToString.Trim
         marc001len = Right("00000" & marc001len, 4)
         Dim marc001str As String = "001" & marc001len & "00000"
-        Dim marc001(1) As String
-        marc001(0) = marc001data
-        marc001(1) = marc001str
-        Return marc001
+        Dim marc001_array(1) As String
+        marc001_array(0) = marc001data
+        marc001_array(1) = marc001str
+        Return marc001_array
     End Function
     Public Function marc005() As String()
         ' Fourteen date digits, the ".", two fraction digits and the "@" give a length entry of
@@ -309,10 +309,10 @@ Public Class marciso
         Dim marc005len As String = lenint.ToString.Trim
         marc005len = Right("00000" & marc005len, 4)
         Dim marc005str As String = "005" & marc005len & "00000"
-        Dim marc005(1) As String
-        marc005(0) = marc005data
-        marc005(1) = marc005str
-        Return marc005
+        Dim marc005_array(1) As String
+        marc005_array(0) = marc005data
+        marc005_array(1) = marc005str
+        Return marc005_array
     End Function
     Public Function marc100() As String()
         Dim a As String = "$a" & Format(Now, "yyyyMMdd")
@@ -321,10 +321,10 @@ Public Class marciso
         Dim marc100len As String = lenint.ToString.Trim
         marc100len = Right("00000" & marc100len, 4)
         Dim marc100str As String = "100" & marc100len & "00000"
-        Dim marc100(1) As String
-        marc100(0) = marc100data
-        marc100(1) = marc100str
-        Return marc100
+        Dim marc100_array(1) As String
+        marc100_array(0) = marc100data
+        marc100_array(1) = marc100str
+        Return marc100_array
     End Function
     Public Function marc101() As String()
         Dim a As String = "$achi"
@@ -333,10 +333,10 @@ Public Class marciso
         Dim marc101len As String = lenint.ToString.Trim
         marc101len = Right("00000" & marc101len, 4)
         Dim marc101str As String = "101" & marc101len & "00000"
-        Dim marc101(1) As String
-        marc101(0) = marc101data
-        marc101(1) = marc101str
-        Return marc101
+        Dim marc101_array(1) As String
+        marc101_array(0) = marc101data
+        marc101_array(1) = marc101str
+        Return marc101_array
     End Function
     Public Function marc102() As String()
         Dim a As String = "$aCN$b540000"
@@ -345,10 +345,10 @@ Public Class marciso
         Dim marc102len As String = lenint.ToString.Trim
         marc102len = Right("00000" & marc102len, 4)
         Dim marc102str As String = "102" & marc102len & "00000"
-        Dim marc102(1) As String
-        marc102(0) = marc102data
-        marc102(1) = marc102str
-        Return marc102
+        Dim marc102_array(1) As String
+        marc102_array(0) = marc102data
+        marc102_array(1) = marc102str
+        Return marc102_array
     End Function
 
 
@@ -415,10 +415,10 @@ Public Class marciso
         marc200len = lenint.ToString.Trim
         marc200len = Right("00000" & marc200len, 4)
         marc200str = "200" & marc200len & "00000"
-        Dim marc200(1) As String
-        marc200(0) = marc200data
-        marc200(1) = marc200str
-        Return marc200
+        Dim marc200_array(1) As String
+        marc200_array(0) = marc200data
+        marc200_array(1) = marc200str
+        Return marc200_array
     End Function
     Public Function marc205(ByVal a As String) As String()
         If Len(a) <> 0 Then a = "$a" & a
@@ -427,10 +427,10 @@ Public Class marciso
         Dim marc205len As String = lenint.ToString.Trim
         marc205len = Right("00000" & marc205len, 4)
         Dim marc205str As String = "205" & marc205len & "00000"
-        Dim marc205(1) As String
-        marc205(0) = marc205data
-        marc205(1) = marc205str
-        Return marc205
+        Dim marc205_array(1) As String
+        marc205_array(0) = marc205data
+        marc205_array(1) = marc205str
+        Return marc205_array
     End Function
     Public Function marc210(ByVal a As String, ByVal c As String, ByVal d As String) As String()
         Dim marc210data, marc210len, marc210str As String
@@ -445,10 +445,10 @@ Public Class marciso
         marc210len = lenint.ToString.Trim
         marc210len = Right("00000" & marc210len, 4)
         marc210str = "210" & marc210len & "00000"
-        Dim marc210(1) As String
-        marc210(0) = marc210data
-        marc210(1) = marc210str
-        Return marc210
+        Dim marc210_array(1) As String
+        marc210_array(0) = marc210data
+        marc210_array(1) = marc210str
+        Return marc210_array
     End Function
     Public Function marc215(ByVal a As String, ByVal d As String) As String()
         Dim marc215data, marc215len, marc215str As String
@@ -462,10 +462,10 @@ Public Class marciso
         marc215len = lenint.ToString.Trim
         marc215len = Right("00000" & marc215len, 4)
         marc215str = "215" & marc215len & "00000"
-        Dim marc215(1) As String
-        marc215(0) = marc215data
-        marc215(1) = marc215str
-        Return marc215
+        Dim marc215_array(1) As String
+        marc215_array(0) = marc215data
+        marc215_array(1) = marc215str
+        Return marc215_array
     End Function
     Public Function marc225(ByVal a As String) As String()
         If Len(a) <> 0 Then a = "$a" & a
@@ -474,10 +474,10 @@ Public Class marciso
         Dim marc225len As String = lenint.ToString.Trim
         marc225len = Right("00000" & marc225len, 4)
         Dim marc225str As String = "225" & marc225len & "00000"
-        Dim marc225(1) As String
-        marc225(0) = marc225data
-        marc225(1) = marc225str
-        Return marc225
+        Dim marc225_array(1) As String
+        marc225_array(0) = marc225data
+        marc225_array(1) = marc225str
+        Return marc225_array
     End Function
     Public Function marc330(ByVal a As String) As String()
         If Len(a) <> 0 Then a = "$a" & a
@@ -486,10 +486,10 @@ Public Class marciso
         Dim marc330len As String = lenint.ToString.Trim
         marc330len = Right("00000" & marc330len, 4)
         Dim marc330str As String = "330" & marc330len & "00000"
-        Dim marc330(1) As String
-        marc330(0) = marc330data
-        marc330(1) = marc330str
-        Return marc330
+        Dim marc330_array(1) As String
+        marc330_array(0) = marc330data
+        marc330_array(1) = marc330str
+        Return marc330_array
     End Function
     Public Function marc410(ByVal a As String) As String()
         If Len(a) <> 0 Then a = "$12001  $a" & a
@@ -498,10 +498,10 @@ Public Class marciso
         Dim marc410len As String = lenint.ToString.Trim
         marc410len = Right("00000" & marc410len, 4)
         Dim marc410str As String = "410" & marc410len & "00000"
-        Dim marc410(1) As String
-        marc410(0) = marc410data
-        marc410(1) = marc410str
-        Return marc410
+        Dim marc410_array(1) As String
+        marc410_array(0) = marc410data
+        marc410_array(1) = marc410str
+        Return marc410_array
     End Function
     Public Function marc517(ByVal a As String) As String()
         If Len(a) <> 0 Then
@@ -514,10 +514,10 @@ Public Class marciso
         Dim marc517len As String = lenint.ToString.Trim
         marc517len = Right("00000" & marc517len, 4)
         Dim marc517str As String = "517" & marc517len & "00000"
-        Dim marc517(1) As String
-        marc517(0) = marc517data
-        marc517(1) = marc517str
-        Return marc517
+        Dim marc517_array(1) As String
+        marc517_array(0) = marc517data
+        marc517_array(1) = marc517str
+        Return marc517_array
     End Function
 
 
@@ -566,10 +566,10 @@ Public Class marciso
         Dim marc606len As String = lenint.ToString.Trim
         marc606len = Right("00000" & marc606len, 4)
         Dim marc606str As String = "606" & marc606len & "00000"
-        Dim marc606(1) As String
-        marc606(0) = marc606data
-        marc606(1) = marc606str
-        Return marc606
+        Dim marc606_array(1) As String
+        marc606_array(0) = marc606data
+        marc606_array(1) = marc606str
+        Return marc606_array
     End Function
     Public Function marc690(ByVal a As String) As String()
         ' "$v5" is added only when a shelf value is present. An empty value gives "##@".
@@ -579,10 +579,10 @@ Public Class marciso
         Dim marc690len As String = lenint.ToString.Trim
         marc690len = Right("00000" & marc690len, 4)
         Dim marc690str As String = "690" & marc690len & "00000"
-        Dim marc690(1) As String
-        marc690(0) = marc690data
-        marc690(1) = marc690str
-        Return marc690
+        Dim marc690_array(1) As String
+        marc690_array(0) = marc690data
+        marc690_array(1) = marc690str
+        Return marc690_array
     End Function
     Public Function marc701(ByVal a As String) As String()
         If Len(a) <> 0 Then
@@ -596,10 +596,10 @@ Public Class marciso
         Dim marc701len As String = lenint.ToString.Trim
         marc701len = Right("00000" & marc701len, 4)
         Dim marc701str As String = "701" & marc701len & "00000"
-        Dim marc701(1) As String
-        marc701(0) = marc701data
-        marc701(1) = marc701str
-        Return marc701
+        Dim marc701_array(1) As String
+        marc701_array(0) = marc701data
+        marc701_array(1) = marc701str
+        Return marc701_array
     End Function
     Public Function marc702(ByVal a As String) As String()
         If Len(a) <> 0 Then
@@ -613,10 +613,10 @@ Public Class marciso
         Dim marc702len As String = lenint.ToString.Trim
         marc702len = Right("00000" & marc702len, 4)
         Dim marc702str As String = "702" & marc702len & "00000"
-        Dim marc702(1) As String
-        marc702(0) = marc702data
-        marc702(1) = marc702str
-        Return marc702
+        Dim marc702_array(1) As String
+        marc702_array(0) = marc702data
+        marc702_array(1) = marc702str
+        Return marc702_array
     End Function
     Public Function marc801() As String()
         ' Nothing here depends on the record, so every call returns the same field.
@@ -626,10 +626,10 @@ Public Class marciso
         Dim marc801len As String = lenint.ToString.Trim
         marc801len = Right("00000" & marc801len, 4)
         Dim marc801str As String = "801" & marc801len & "00000"
-        Dim marc801(1) As String
-        marc801(0) = marc801data
-        marc801(1) = marc801str
-        Return marc801
+        Dim marc801_array(1) As String
+        marc801_array(0) = marc801data
+        marc801_array(1) = marc801str
+        Return marc801_array
     End Function
     ''' <summary>
     ''' Both subfields are always written, even when empty. For example, marc905("", "") gives
@@ -643,10 +643,10 @@ Public Class marciso
         Dim marc905len As String = lenint.ToString.Trim
         marc905len = Right("00000" & marc905len, 4)
         Dim marc905str As String = "905" & marc905len & "00000"
-        Dim marc905(1) As String
-        marc905(0) = marc905data
-        marc905(1) = marc905str
-        Return marc905
+        Dim marc905_array(1) As String
+        marc905_array(0) = marc905data
+        marc905_array(1) = marc905str
+        Return marc905_array
     End Function
 
 

@@ -1,0 +1,36 @@
+''' <summary>
+''' Start form: each entry opens one of the program's screens.
+''' </summary>
+Public Class rfid_main
+
+    Private Sub rfid_main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        '入口按钮统一样式
+        For Each lb As Label In FlowLayoutPanel1.Controls
+            lb.Size = New Size(300, 40)
+            lb.Cursor = Cursors.Hand
+            lb.Font = New Font("微软雅黑", 12, FontStyle.Bold, GraphicsUnit.Point)
+            lb.ForeColor = Color.White
+            lb.BackColor = Color.FromArgb(0, 112, 192)
+            lb.TextAlign = ContentAlignment.MiddleCenter
+            lb.Margin = New Padding(0, 0, 0, 10)
+        Next
+    End Sub
+
+    '流通统计
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
+        Dim fm As New lt_lttj
+        fm.Show()
+    End Sub
+
+    '数据库升级
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+        Dim fm As New par_system
+        fm.Show()
+    End Sub
+
+    '读写器测试
+    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
+        Dim fm As New Form3
+        fm.Show()
+    End Sub
+End Class
