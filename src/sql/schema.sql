@@ -80,3 +80,60 @@ CREATE TABLE rfid_uid (id int identity(1,1) NOT FOR REPLICATION primary key nonc
   uid char(40) default ' ' not null, list_txm char(40) default ' ' not null, intime [datetime] NULL, listname char(40) default ' ' not null,
   user_name char(40) default ' ' not null, wxlx char(40) default ' ' not null, list_box char(40) default ' ' not null)
 GO
+-- 读者证检查：代码 0 正常（读者证号、单位、类别、卡号、姓名、允借册数、状态位），1601 无此读者，1602 状态位非 0 的读者
+CREATE PROC dz_card @card varchar(40)
+AS
+DECLARE @n int
+DECLARE @zt varchar(10)
+SELECT @n = count(*) FROM dzxxb WHERE 读者证号 = @card OR 卡号 = @card
+IF @n = 0
+BEGIN
+  SELECT '1601' AS 代码, '无此读者' AS 说明
+  RETURN
+END
+SELECT @zt = 状态位 FROM dzxxb WHERE 读者证号 = @card OR 卡号 = @card
+IF @zt <> '0'
+BEGIN
+  SELECT '1602' AS 代码, '已注销读者' AS 说明
+  RETURN
+END
+SELECT TOP 1 '0' AS 代码, 读者证号, 读者单位, 读者类别, 卡号, 读者姓名, 允借册数, 状态位 FROM dzxxb WHERE 读者证号 = @card OR 卡号 = @card ORDER BY 标识列
+GO
+-- 文献的流通类型与分配地址（按索取号范围和文献类型）
+CREATE PROC wx_ltlx @ssh varchar(50), @wxlx varchar(20)
+AS
+SELECT 流通类型, 分配地址 FROM gc2ltlx WHERE @ssh BETWEEN 起始类号 AND 终止类号 AND 文献类型 = @wxlx
+GO
+-- 借书证：姓名、证号、允借册数、有效期至、借出册数、总册数、超期册数、已借册数、读者类别
+CREATE PROC dzxxb_card @card varchar(40)
+AS
+SELECT d.读者姓名, d.读者证号, d.允借册数, CONVERT(varchar(10), d.有效期至, 23) AS 有效期至,
+  (SELECT count(*) FROM ltxxb WHERE 读者证号 = d.读者证号 AND 借还标志 = 'O') AS 借出册数,
+  d.允借册数 AS 总册数,
+  (SELECT count(*) FROM ltxxb WHERE 读者证号 = d.读者证号 AND 借还标志 = 'O' AND 限还时刻 < getdate()) AS 超期册数,
+  (SELECT count(*) FROM ltxxb WHERE 读者证号 = d.读者证号 AND 借还标志 = 'O') AS 已借册数,
+  d.读者类别
+FROM dzxxb d WHERE d.卡号 = @card OR d.读者证号 = @card
+GO
+-- 标签上的图书：uid、正题名、索取号、馆藏地址、条形码、流通类型、流通类型的分配地址（'*' 为任意地址）
+CREATE PROC wxxxb_uid @uid varchar(40)
+AS
+SELECT u.uid, w.正题名, w.索取号, t.分配地址, t.条形码, g.流通类型, g.分配地址
+FROM rfid_uid u INNER JOIN tmxxb t ON t.条形码 = u.txm INNER JOIN wxxxb w ON w.控制号 = t.控制号
+  LEFT JOIN gc2ltlx g ON w.索取号 BETWEEN g.起始类号 AND g.终止类号 AND g.文献类型 = w.文献类型
+WHERE u.uid = @uid
+GO
+-- 还书：在借记录记为归还，返回流通次数、借还标志、控制号、索取号、归还时刻、读者证号、正题名、文献类型
+CREATE PROC lt_gh @txm varchar(40)
+AS
+DECLARE @id int
+SELECT @id = 标识列 FROM ltxxb WHERE 条形码 = @txm AND 借还标志 = 'O'
+IF @id IS NULL
+BEGIN
+  RETURN
+END
+UPDATE ltxxb SET 借还标志 = 'I', 归还时刻 = getdate() WHERE 标识列 = @id
+SELECT (SELECT count(*) FROM ltxxb WHERE 条形码 = @txm) AS 流通次数, l.借还标志, l.控制号, w.索取号, l.归还时刻,
+  l.读者证号, w.正题名, w.文献类型
+FROM ltxxb l LEFT JOIN wxxxb w ON w.控制号 = l.控制号 WHERE l.标识列 = @id
+GO

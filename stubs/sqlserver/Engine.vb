@@ -4,7 +4,7 @@
 Imports System.Globalization
 Imports Mono.Data.Sqlite
 
-Public Class Engine
+Partial Public Class Engine
     Private ReadOnly conn As SqliteConnection
 
     Public Sub New(ByVal file As String)
@@ -28,17 +28,19 @@ Public Class Engine
     Public Function RunBatch(ByVal sql As String, ByVal parameters As Dictionary(Of String, Object)) As List(Of Result)
         Dim results As New List(Of Result)
         SyncLock conn
-            If Regex.IsMatch(sql, "^\s*create\s+(proc|procedure|function)\b", RegexOptions.IgnoreCase) Then
-                Throw New NotSupportedException("CREATE PROC/FUNCTION")
+            Dim create As Match = Regex.Match(Translate.Mask(sql, New List(Of String)), "^\s*create\s+(proc|procedure|function)\s+(?:dbo\.)?(\w+)", RegexOptions.IgnoreCase)
+            If create.Success Then
+                Store(create.Groups(2).Value, sql)
+                Return results
             End If
             For Each st As String In Translate.Statements(sql)
-                results.Add(Run(Translate.Statement(st), parameters))
+                results.AddRange(RunStatement(st, parameters))
             Next
         End SyncLock
         Return results
     End Function
 
-    Private Function Run(ByVal sql As String, Optional ByVal parameters As Dictionary(Of String, Object) = Nothing) As Result
+    Friend Function Run(ByVal sql As String, Optional ByVal parameters As Dictionary(Of String, Object) = Nothing) As Result
         Dim r As New Result
         Using cmd As New SqliteCommand(sql, conn)
             If parameters IsNot Nothing Then
