@@ -23,6 +23,7 @@ Partial Class rfid_main
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -47,6 +48,7 @@ Partial Class rfid_main
         Me.FlowLayoutPanel1.Controls.Add(Me.Label1)
         Me.FlowLayoutPanel1.Controls.Add(Me.Label2)
         Me.FlowLayoutPanel1.Controls.Add(Me.Label3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label4)
         Me.FlowLayoutPanel1.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(47, 90)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
@@ -66,6 +68,11 @@ Partial Class rfid_main
         '
         Me.Label3.Name = "Label3"
         Me.Label3.Text = "读写器测试"
+        '
+        'Label4
+        '
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "RFID应用设置"
         '
         'rfid_main
         '
@@ -90,4 +97,5 @@ Partial Class rfid_main
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
 End Class

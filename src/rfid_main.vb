@@ -33,4 +33,10 @@ Public Class rfid_main
         Dim fm As New Form3
         fm.Show()
     End Sub
+
+    'RFID应用设置
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
+        Dim fm As New par_main
+        fm.Show()
+    End Sub
 End Class

@@ -137,3 +137,6 @@ SELECT (SELECT count(*) FROM ltxxb WHERE 条形码 = @txm) AS 流通次数, l.�
   l.读者证号, w.正题名, w.文献类型
 FROM ltxxb l LEFT JOIN wxxxb w ON w.控制号 = l.控制号 WHERE l.标识列 = @id
 GO
+-- 操作日志：系统、操作员、应用程序、内容、时间
+CREATE TABLE rfid_rzb (id int identity(1,1) primary key, xt varchar(50) NULL, czy varchar(40) NULL, yxcx varchar(50) NULL, info varchar(200) NULL, sj datetime NULL)
+GO

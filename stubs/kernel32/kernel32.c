@@ -24,6 +24,15 @@ static char *unix_path(const char *path)
     return p;
 }
 
+/* Mono hands every string of a VB Declare back to the caller, decoding as many bytes as the
+   string had characters: a multi-byte character there would be cut. The input strings are local
+   copies on the VB side, so they are left as ASCII once used. */
+static void ascii_only(const char *s)
+{
+    char *p;
+    for (p = (char *)s; p && *p; p++) if ((unsigned char)*p >= 0x80) *p = '?';
+}
+
 /* Reads the whole file as lines; returns the count (0 when there is no file). */
 static int read_lines(const char *path, char ***lines)
 {
@@ -101,6 +110,7 @@ int GetPrivateProfileStringA(const char *app, const char *key, const char *def,
     if (size > 0) { memcpy(out, result, len); out[len] = 0; memset(out + len + 1, ' ', size - len - 1); }
     for (i = 0; i < n; i++) free(lines[i]);
     free(lines); free(copy); free(path);
+    ascii_only(app); ascii_only(key); ascii_only(def); ascii_only(file);
     return len;
 }
 
@@ -122,5 +132,6 @@ int WritePrivateProfileStringA(const char *app, const char *key, const char *val
     if (sec < 0) fprintf(f, "[%s]\n%s\n", app, line);
     fclose(f);
     free(lines); free(path);
+    ascii_only(app); ascii_only(key); ascii_only(value); ascii_only(file);
     return 1;
 }

@@ -112,6 +112,8 @@ Public Class Tds
         w.Bytes({14, 0, 0, 0})
         w.EnvChange(1, "torlavex", "master")
         w.EnvChange(4, "4096", "4096")
+        ' The collation (SQL_Latin1_General_CP1_CI_AS), which SqlClient needs for its parameters.
+        w.Bytes({&HE3, 8, 0, 7, 5, 9, 4, &HD0, 0, 52, 0})
         w.Bytes(Done(0, 0))
         Return w.ToArray()
     End Function
@@ -137,7 +139,7 @@ Public Class Tds
                     w.Byte(&H81)
                     w.Word(r.Columns.Count)
                     For Each c As String In r.Columns
-                        w.Bytes({0, 0, 0, 0, 1, 0, &HE7, &HFF, &HFF, 4, 8, &HD0, 0, 52})
+                        w.Bytes({0, 0, 0, 0, 1, 0, &HE7, &HFF, &HFF, 9, 4, &HD0, 0, 52})
                         w.BVarChar(c)
                     Next
                     For Each row As String() In r.Rows
