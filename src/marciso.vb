@@ -183,6 +183,26 @@ Public Class marciso
     ''' Builds the initials one character at a time. Characters outside the bands pass through and
     ''' are then upper-cased by UCase, so "ab" returns "AB". Empty input returns "".
     ''' </summary>
+    ''' <summary>
+    ''' A record as marc_data writes it (leader, directory, Chr(30) after the directory and after each
+    ''' field, Chr(31) before each subfield code, Chr(29) at the end) as readable lines, one a field:
+    ''' the tag, the indicators, then |code:value for each subfield; marc_w reads these lines back.
+    ''' </summary>
+    Public Function marc_text(ByVal marc As String) As String
+        Dim parts() As String = marc.TrimEnd(Chr(29)).Split(Chr(30))
+        If Len(parts(0)) < 24 Then Return ""
+        Dim directory As String = parts(0).Substring(24)
+        Dim lines As New System.Text.StringBuilder
+        For i As Integer = 0 To Math.Min(directory.Length \ 12, parts.Length - 1) - 1
+            Dim subfields() As String = parts(i + 1).Split(Chr(31))
+            lines.Append(directory.Substring(i * 12, 3) & " " & subfields(0))
+            For j As Integer = 1 To subfields.Length - 1
+                lines.Append("|" & Left(subfields(j), 1) & ":" & Mid(subfields(j), 2))
+            Next
+            lines.Append(vbCrLf)
+        Next
+        Return lines.ToString
+    End Function
     Public Function GetDataFrompy(ByVal sqlstr As String) As String
         Dim I As Integer, strTmp As String = ""
         Dim intLoop1 As Integer = 1

@@ -14,6 +14,7 @@ Public Class rfid_main
             lb.TextAlign = ContentAlignment.MiddleCenter
             lb.Margin = New Padding(0, 0, 0, 10)
         Next
+        ComboBox1.SelectedIndex = 0
     End Sub
 
     '流通统计
@@ -37,6 +38,21 @@ Public Class rfid_main
     'RFID应用设置
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
         Dim fm As New par_main
+        fm.Show()
+    End Sub
+
+    '新书通报
+    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
+        Dim fm As New book_js_xstb
+        fm.Show()
+    End Sub
+
+    '图书检索列表：按所选字段检索右侧输入的内容，勾选时只查标签已定位的图书
+    Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
+        Dim fm As New book_js_uid
+        fm.Label1.Text = ComboBox1.Text
+        fm.Label2.Text = TextBox1.Text.Trim
+        fm.Label3.Text = If(CheckBox1.Checked, "1", "0")
         fm.Show()
     End Sub
 End Class

@@ -15,3 +15,29 @@ Module UI
         Return Nothing
     End Function
 End Module
+
+''' <summary>
+''' A grid cell's content clicked as a user does: its row selected first.
+''' </summary>
+Module GridUI
+    Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
+        grid.ClearSelection()
+        grid.Rows(row).Selected = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' An ISO 2709 record as book_bm.marc_data writes it, from (tag, field) pairs.
+    ''' </summary>
+    Function Iso(ByVal ParamArray fields() As String) As String
+        Dim directory As String = "", data As String = ""
+        For i As Integer = 0 To fields.Length - 1 Step 2
+            Dim f As String = fields(i + 1).Replace("$", Chr(31)) & Chr(30)
+            directory &= fields(i) & f.Length.ToString("0000") & data.Length.ToString("00000")
+            data &= f
+        Next
+        directory &= Chr(30)
+        Return (24 + directory.Length + data.Length + 1).ToString("00000") & "nam0 22" & (24 + directory.Length).ToString("00000") & "   450 " & directory & data & Chr(29)
+    End Function
+End Module

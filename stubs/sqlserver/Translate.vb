@@ -1,7 +1,8 @@
 ' Rewrites the T-SQL forms that the program's own SQL and its schema use into SQLite's, and no
 ' others: TOP, alias = value select items, + joining strings, ISNULL, CONVERT(varchar, x, 23),
 ' datediff(day, ..), dbo. prefixes, and in DDL identity, (non)clustered, a trailing comma in a
-' column list and index names that T-SQL scopes to their table.
+' column list, index names that T-SQL scopes to their table and character columns that compare
+' without trailing spaces.
 Public Module Translate
     Private Const Opt As RegexOptions = RegexOptions.IgnoreCase
 
@@ -43,6 +44,10 @@ Public Module Translate
             s = Regex.Replace(s, "\s+(non)?clustered\b", "", Opt)
             s = Regex.Replace(s, "\[?\bdatetime\b\]?", "text", Opt)
             s = Regex.Replace(s, ",\s*\)\s*$", ")")
+        End If
+        ' SQL Server compares character columns ignoring trailing spaces: so does SQLite's RTRIM.
+        If Regex.IsMatch(s, "^\s*(create|alter)\s+table\b", Opt) Then
+            s = Regex.Replace(s, "\bn?(var)?char\s*\(\s*\d+\s*\)", "$0 collate rtrim", Opt)
         End If
         s = Regex.Replace(s, "^\s*create\s+index\s+(\w+)\s+on\s+(\w+)", "create index $2_$1 on $2", Opt)
         s = SelectLists(s)
