@@ -33,7 +33,7 @@ Partial Class UserControl_ini
         '
         'TableLayoutPanel1
         '
-        Me.TableLayoutPanel1.AutoSize = True
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(560, 400)
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(30, 70)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"

@@ -55,4 +55,10 @@ Public Class rfid_main
         fm.Label3.Text = If(CheckBox1.Checked, "1", "0")
         fm.Show()
     End Sub
+
+    '读者办证
+    Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click
+        Dim fm As New book_work_dzzhmain
+        fm.Show()
+    End Sub
 End Class

@@ -41,3 +41,22 @@ Module GridUI
         Return (24 + directory.Length + data.Length + 1).ToString("00000") & "nam0 22" & (24 + directory.Length).ToString("00000") & "   450 " & directory & data & Chr(29)
     End Function
 End Module
+
+''' <summary>
+''' Answers the message box that an action shows with the reply.
+''' </summary>
+Module MessageBoxUI
+    Sub Answer(ByVal reply As DialogResult, ByVal action As Action)
+        Dim t As New Timer
+        t.Interval = 100
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                               If Not box.GetType().Name.Contains("MessageBox") Then Return
+                               t.Stop()
+                               box.DialogResult = reply
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+    End Sub
+End Module
