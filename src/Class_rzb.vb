@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 ''' <summary>
 ''' Writes one row to the log table rfid_rzb per call, with the time of the call.
 ''' </summary>
@@ -6,15 +5,7 @@ Public Class Class_rzb
     Private db As New DataBase
 
     Public Sub rfid_rzb(ByVal xt As String, ByVal czy As String, ByVal yxcx As String, ByVal info As String)
-        Using conn As New SqlConnection(db.ConnectionString())
-            conn.Open()
-            Dim cmd As New SqlCommand("insert into rfid_rzb (xt, czy, yxcx, info, sj) values (@xt, @czy, @yxcx, @info, getdate())", conn)
-            cmd.Parameters.AddWithValue("@xt", xt)
-            cmd.Parameters.AddWithValue("@czy", czy)
-            cmd.Parameters.AddWithValue("@yxcx", yxcx)
-            cmd.Parameters.AddWithValue("@info", info)
-            cmd.ExecuteNonQuery()
-        End Using
+        db.RunDelOrInsSQL("insert into rfid_rzb (xt, czy, yxcx, info, sj) values (@0, @1, @2, @3, getdate())", xt, czy, yxcx, info)
     End Sub
 
 End Class

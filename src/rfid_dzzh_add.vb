@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 ''' <summary>
 ''' 增加新读者: a text box for each dzxxb field (named after the column); Label2 saves the reader.
 ''' </summary>
@@ -32,19 +31,12 @@ Public Class rfid_dzzh_add
     ''' Runs SQL whose @0, @1 .. are the fields' values in order, then the extra values.
     ''' </summary>
     Protected Sub Run(ByVal sql As String, ByVal ParamArray extra() As String)
-        Using conn As New SqlConnection(db.ConnectionString())
-            conn.Open()
-            Dim cmd As New SqlCommand(sql, conn)
-            Dim values As New List(Of String)
-            For Each field As String In Fields
-                values.Add(Box(field).Text.Trim)
-            Next
-            values.AddRange(extra)
-            For i As Integer = 0 To values.Count - 1
-                cmd.Parameters.AddWithValue("@" & i, values(i))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
+        Dim values As New List(Of Object)
+        For Each field As String In Fields
+            values.Add(Box(field).Text.Trim)
+        Next
+        values.AddRange(extra)
+        db.RunDelOrInsSQL(sql, values.ToArray())
     End Sub
 
     '保存
@@ -75,17 +67,12 @@ Public Class rfid_dzzh_edit
 
     Private Sub rfid_dzzh_edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label1.Text = "修改读者"
-        Using conn As New SqlConnection(db.ConnectionString())
-            Dim da As New SqlDataAdapter("select 读者证号,读者姓名,读者单位,卡号,读者类别,状态位,允借册数 from dzxxb where 读者证号=@0", conn)
-            da.SelectCommand.Parameters.AddWithValue("@0", Label7.Text)
-            Dim dt As New DataTable
-            da.Fill(dt)
-            For Each dr As DataRow In dt.Rows
-                For i As Integer = 0 To Fields.Length - 1
-                    Box(Fields(i)).Text = dr(i).ToString.Trim
-                Next
+        Dim dv As DataView = db.RunSelectSQL("select 读者证号,读者姓名,读者单位,卡号,读者类别,状态位,允借册数 from dzxxb where 读者证号=@0", Label7.Text)
+        For Each dr As DataRow In dv.Table.Rows
+            For i As Integer = 0 To Fields.Length - 1
+                Box(Fields(i)).Text = dr(i).ToString.Trim
             Next
-        End Using
+        Next
     End Sub
 
     Protected Overrides Sub save()

@@ -30,6 +30,8 @@ Partial Class rfid_main
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -58,10 +60,12 @@ Partial Class rfid_main
         Me.FlowLayoutPanel1.Controls.Add(Me.Label5)
         Me.FlowLayoutPanel1.Controls.Add(Me.Label6)
         Me.FlowLayoutPanel1.Controls.Add(Me.Label7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label9)
         Me.FlowLayoutPanel1.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(47, 90)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
-        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(310, 500)
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(310, 600)
         '
         'Label1
         '
@@ -98,6 +102,16 @@ Partial Class rfid_main
         Me.Label7.Name = "Label7"
         Me.Label7.Text = "读者办证"
         '
+        'Label8
+        '
+        Me.Label8.Name = "Label8"
+        Me.Label8.Text = "图书编目"
+        '
+        'Label9
+        '
+        Me.Label9.Name = "Label9"
+        Me.Label9.Text = "编目查重"
+        '
         'ComboBox1
         '
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -127,7 +141,7 @@ Partial Class rfid_main
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(700, 600)
+        Me.ClientSize = New System.Drawing.Size(700, 700)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.ComboBox1)
@@ -152,6 +166,8 @@ Partial Class rfid_main
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox

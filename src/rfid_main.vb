@@ -61,4 +61,21 @@ Public Class rfid_main
         Dim fm As New book_work_dzzhmain
         fm.Show()
     End Sub
+
+    '图书编目
+    Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click
+        Dim fm As New book_bm
+        fm.Show()
+    End Sub
+
+    '编目查重：在图书编目窗体之上打开，查到的标准编号可带入该窗体
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
+        Dim bm As New book_bm
+        bm.Show()
+        Dim fm As New book_check_ztc
+        fm.TopLevel = False
+        bm.Controls.Add(fm)
+        fm.BringToFront()
+        fm.Show()
+    End Sub
 End Class

@@ -8,6 +8,23 @@ Module UI
         Application.DoEvents()
     End Sub
 
+    Sub Leave(ByVal ctrl As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctrl, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Shows a form and waits until the window manager has made it the active form.
+    ''' </summary>
+    Sub ShowActive(ByVal fm As Form)
+        fm.Show()
+        fm.Activate()
+        Dim until As Date = Now.AddSeconds(5)
+        While Form.ActiveForm IsNot fm AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
     Function OpenForm(Of T As Form)() As T
         For Each f As Form In Application.OpenForms
             If TypeOf f Is T Then Return CType(f, T)
@@ -43,7 +60,7 @@ Module GridUI
 End Module
 
 ''' <summary>
-''' Answers the message box that an action shows with the reply.
+''' Answers the message box or file dialog that an action shows with the reply.
 ''' </summary>
 Module MessageBoxUI
     Sub Answer(ByVal reply As DialogResult, ByVal action As Action)
@@ -51,9 +68,13 @@ Module MessageBoxUI
         t.Interval = 100
         AddHandler t.Tick, Sub()
                                Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               If Not box.GetType().Name.Contains("MessageBox") Then Return
+                               If box.GetType().Namespace <> "System.Windows.Forms" Then Return
                                t.Stop()
-                               box.DialogResult = reply
+                               If reply = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then
+                                   box.AcceptButton.PerformClick()
+                               Else
+                                   box.DialogResult = reply
+                               End If
                            End Sub
         t.Start()
         action()
