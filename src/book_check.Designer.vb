@@ -59,7 +59,7 @@ Partial Class book_check
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.MultiSelect = False
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DataGridView1.Location = New System.Drawing.Point(30, 70)
         Me.DataGridView1.Size = New System.Drawing.Size(760, 380)
         Me.DataGridView1.Name = "DataGridView1"

@@ -134,7 +134,7 @@ Partial Class book_gc
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.MultiSelect = False
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DataGridView1.Location = New System.Drawing.Point(30, 185)
         Me.DataGridView1.Size = New System.Drawing.Size(600, 260)
         Me.DataGridView1.Name = "DataGridView1"

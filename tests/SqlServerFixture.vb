@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 ''' <summary>
 ''' Starts the SQL Server stand-in on a free port with a new database file and points the
-''' program's config.ini at it, as DataBase reads it.
+''' program's config.ini, written anew, at it, as DataBase reads it.
 ''' </summary>
 Public Class SqlServerFixture
     Implements IDisposable
@@ -25,6 +25,7 @@ Public Class SqlServerFixture
         server = Process.Start(info)
         server.StandardOutput.ReadLine()
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "config"))
+        IO.File.Delete(Path.Combine(Application.StartupPath, "config", "config.ini"))
         Dim w As New rfid_ini_write
         w.rfid_server("127.0.0.1," & port, App)
         w.rfid_userid("sa", App)
