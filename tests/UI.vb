@@ -31,16 +31,14 @@ Module UI
         Next
         Return Nothing
     End Function
-End Module
 
-''' <summary>
-''' A grid cell's content clicked as a user does: its row selected first.
-''' </summary>
-Module GridUI
+    ''' <summary>
+    ''' A grid cell's content clicked as a user does: its row selected first.
+    ''' </summary>
     Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
         grid.ClearSelection()
         grid.Rows(row).Selected = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
         Application.DoEvents()
     End Sub
 
@@ -57,12 +55,10 @@ Module GridUI
         directory &= Chr(30)
         Return (24 + directory.Length + data.Length + 1).ToString("00000") & "nam0 22" & (24 + directory.Length).ToString("00000") & "   450 " & directory & data & Chr(29)
     End Function
-End Module
 
-''' <summary>
-''' Answers the message box or file dialog that an action shows with the reply.
-''' </summary>
-Module MessageBoxUI
+    ''' <summary>
+    ''' Answers the message box or file dialog that an action shows with the reply.
+    ''' </summary>
     Sub Answer(ByVal reply As DialogResult, ByVal action As Action)
         Dim t As New Timer
         t.Interval = 100
