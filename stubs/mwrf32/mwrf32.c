@@ -5,6 +5,11 @@
 
 static int open_port = -1;
 
+static int opened(int icdev)
+{
+    return open_port >= 0 && icdev == open_port + 1;
+}
+
 /* Opens the reader on the port; returns its device handle, or -1 for a negative port. */
 int rf_init(short port, long long baud)
 {
@@ -15,21 +20,21 @@ int rf_init(short port, long long baud)
 
 int rf_exit(int icdev)
 {
-    if (icdev != open_port + 1) return -1;
+    if (!opened(icdev)) return -1;
     open_port = -1;
     return 0;
 }
 
 int rf_beep(int icdev, unsigned int msec)
 {
-    return icdev == open_port + 1 ? 0 : -1;
+    return opened(icdev) ? 0 : -1;
 }
 
 /* The serial of the card on the open reader; 1 when there is none. */
 static int card(int icdev, unsigned long long *snr)
 {
     const char *serial = getenv("MWRF32_CARD");
-    if (icdev != open_port + 1 || open_port < 0) return -1;
+    if (!opened(icdev)) return -1;
     if (!serial || !*serial) return 1;
     *snr = strtoull(serial, NULL, 10);
     return 0;
@@ -47,5 +52,5 @@ int rf_anticoll(int icdev, char bcnt, unsigned long long *snr)
 
 int rf_halt(int icdev)
 {
-    return icdev == open_port + 1 ? 0 : -1;
+    return opened(icdev) ? 0 : -1;
 }
