@@ -27,7 +27,8 @@ Public Class Form3
     ''' <summary>
     ''' Mod-10 check digit for an 8-digit code. Digits 1, 3, 5 and 7 are doubled, and a two-digit
     ''' product becomes its digit sum (7 to 14 to 5). All eight are added, and the check is 10 minus
-    ''' the last digit of the sum. Missing or non-digit characters count as 0 through Val.
+    ''' the last digit of the sum, or 0 when that digit is 0. Missing or non-digit characters count
+    ''' as 0 through Val.
     ''' </summary>
     Public Function TXM(ByVal S As String) As String
 
@@ -77,8 +78,7 @@ Public Class Form3
         Dim m As Integer
 
         j = 0
-        ' The sum is at most 72, so Mid(i, 2, 1) is always its units digit. A sum ending in 0
-        ' gives 10, not 0.
+        ' The sum is at most 72, so Mid(i, 2, 1) is always its units digit.
         If i >= 10 Then
             j = Val(Mid(i, 2, 1))
             j = 10 - j
@@ -88,7 +88,7 @@ Public Class Form3
 
         End If
         ' For the default "20000001" the sum is 4 + 1 = 5, so the check digit is 5.
-        m = j
+        m = j Mod 10
         Return m
     End Function
 

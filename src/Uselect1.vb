@@ -191,15 +191,14 @@ Public Class Uselect1
 
                     ' Reserves a control number by inserting a placeholder row with MAX(控制号)+1, so
                     ' the next MAX call returns a higher value. One row is inserted per selected
-                    ' grid row. CDbl fails on the empty text of a NULL maximum, so wxxxb must
-                    ' already hold a control number.
+                    ' grid row.
                     Dim sql As String = "SELECT MAX(控制号) AS maxid FROM wxxxb"
                     Dim dv As DataView
                     dv = db.RunSelectSQL(sql)
                     Dim dr As DataRow
                     For Each dr In dv.Table.Rows
                         Dim i1 As Integer
-                        i1 = CDbl(dr(0).ToString().Trim()) + 1
+                        i1 = Val(dr(0).ToString().Trim()) + 1
                         Label9.Text = i1
                         Dim strsql As String = "INSERT INTO wxxxb(文献类型,作品语种,控制号)" & "VALUES('中文图书','chi'," & i1 & ")"
                         db.RunDelOrInsSQL(strsql)

@@ -168,9 +168,9 @@ Public Class book_bm
     Private Sub d010_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles d010.Leave
         Dim NumDouble As Double
         If Len(Me.d010.Text) > 0 Then
-            NumDouble = Val(Me.d010.Text)
-            ' The format string adds a trailing space. Example: "25" becomes "CNY25.00 ". Save
-            ' strips "CNY" and "￥" before storing the number.
+            NumDouble = Val(Replace(Replace(Me.d010.Text, "CNY", ""), "￥", ""))
+            ' The format string adds a trailing space. Example: "25" becomes "CNY25.00 ". Like Save,
+            ' it strips "CNY" and "￥" before taking the number.
             Me.d010.Text = "CNY" & Format(NumDouble, "0.00 ")
         End If
         If Len(Me.d010.Text) = 0 Then

@@ -180,10 +180,6 @@ Public Class marciso
     End Function
 
     ''' <summary>
-    ''' Builds the initials one character at a time. Characters outside the bands pass through and
-    ''' are then upper-cased by UCase, so "ab" returns "AB". Empty input returns "".
-    ''' </summary>
-    ''' <summary>
     ''' A record as marc_data writes it (leader, directory, Chr(30) after the directory and after each
     ''' field, Chr(31) before each subfield code, Chr(29) at the end) as readable lines, one a field:
     ''' the tag, the indicators, then |code:value for each subfield; marc_w reads these lines back.
@@ -203,6 +199,11 @@ Public Class marciso
         Next
         Return lines.ToString
     End Function
+
+    ''' <summary>
+    ''' Builds the initials one character at a time. Characters outside the bands pass through and
+    ''' are then upper-cased by UCase, so "ab" returns "AB". Empty input returns "".
+    ''' </summary>
     Public Function GetDataFrompy(ByVal sqlstr As String) As String
         Dim I As Integer, strTmp As String = ""
         Dim intLoop1 As Integer = 1

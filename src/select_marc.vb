@@ -1,7 +1,7 @@
 ''' <summary>
-''' 选择MARC: opens a MARC data file (ISO 2709), lists its records with the one whose ISBN is in
-''' Label3 first, and puts the chosen record on the clipboard as marciso.marc_text lines, which
-''' book_bm's Marc数据添加 reads back.
+''' 选择MARC: opens a MARC data file (ISO 2709, code page 936), lists its records with the one
+''' whose ISBN is in Label3 first, and puts the chosen record on the clipboard as marciso.marc_text
+''' lines, which book_bm's Marc数据添加 reads back.
 ''' </summary>
 Public Class select_marc
     Dim marc As New marciso
@@ -18,7 +18,7 @@ Public Class select_marc
         records.Clear()
         ListBox1.Items.Clear()
         Dim isbn As String = Label3.Text.Replace("-", "").Trim
-        For Each record As String In IO.File.ReadAllText(file, System.Text.Encoding.Default).Split(Chr(29))
+        For Each record As String In IO.File.ReadAllText(file, System.Text.Encoding.GetEncoding(936)).Split(Chr(29))
             record = record.TrimStart()
             If record = "" Then Continue For
             Dim a() As String = marc.marc_w(marc.marc_text(record))

@@ -85,6 +85,10 @@ Public Class CataloguingTests
         bm.d010.Text = "25"
         Leave(bm.d010)
         Assert.Equal("CNY25.00 ", bm.d010.Text)
+        '已带前缀的价格
+        bm.d010.Text = "￥9.5"
+        Leave(bm.d010)
+        Assert.Equal("CNY9.50 ", bm.d010.Text)
         bm.a215.Text = " 320页 "
         Leave(bm.a215)
         Assert.Equal("320页", bm.a215.Text)
@@ -140,7 +144,8 @@ Public Class CataloguingTests
     <Fact>
     Sub SelectMarcPutsChosenRecordOnClipboard()
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".iso")
-        IO.File.WriteAllText(file, CatalogueFixture.Marc2 & vbCrLf & CatalogueFixture.Marc)
+        'MARC 文件为 GBK（代码页 936）
+        IO.File.WriteAllText(file, CatalogueFixture.Marc2 & vbCrLf & CatalogueFixture.Marc, Text.Encoding.GetEncoding(936))
         bm.a010.Text = "7-02-001234-5"
         Click(bm.Label29)
         Dim fm As select_marc = OpenForm(Of select_marc)()
@@ -211,5 +216,32 @@ Public Class CataloguingTests
         check.Close()
         host.Close()
         start.Close()
+    End Sub
+End Class
+
+''' <summary>
+''' A new library: the 中央库 (wxxxb) holds no record, the 套录库 holds 红楼梦.
+''' </summary>
+Public Class EmptyCatalogueTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Private ReadOnly fixture As SqlServerFixture
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        Me.fixture = fixture
+    End Sub
+
+    <Fact>
+    Sub ReferenceOnEmptyCentralLibraryGetsControlNumberOne()
+        fixture.Db.RunDelOrInsSQL("insert into tlxxb(索取号,正题名,责任者,标准编号,marc) values ('I242/1','红楼梦','曹雪芹著','7-02-001234-5',@0)", CatalogueFixture.Marc)
+        Dim bm As New book_bm
+        ShowActive(bm)
+        Click(bm.Label24)
+        bm.Uselect11.a010.Text = "7-02"
+        Click(bm.Uselect11.Label24)
+        bm.Uselect11.DataGridView1.Rows(0).Selected = True
+        Click(bm.Uselect11.Label23)
+        Assert.Equal({"1", "红楼梦"}, {bm.Label34.Text, bm.a200.Text})
+        bm.Close()
     End Sub
 End Class

@@ -20,10 +20,10 @@ Public Class LoansFixture
         Db.RunDelOrInsSQL("insert into xklmb(类目代码,类目名称,起始分类号,中止分类号) values ('K','历史','K','L')")
         Dim loans As String(,) = {{"D1", "T1", "1"}, {"D2", "T1", "1"}, {"D1", "T2", "2"}, {"D1", "T1", "1"}, {"D2", "T1", "1"}, {"D1", "T2", "2"}}
         For i As Integer = 0 To 5
-            Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values ('" & loans(i, 0) & "','" & loans(i, 1) & "'," & loans(i, 2) & ",'普通','" & Day(i + 1) & " 10:00:00','" & Day(i + 1) & " 10:00:00','I',0)")
+            Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values (@0,@1,@2,'普通',@3,@3,'I',0)", loans(i, 0), loans(i, 1), CInt(loans(i, 2)), Day(i + 1) & " 10:00:00")
         Next
-        Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values ('D2','T1',1,'普通','" & Day(7) & " 10:00:00','" & Format(Now.AddDays(-3), "yyyy-MM-dd HH:mm:ss") & "','O',0)")
-        Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values ('D1','T1',1,'普通','" & Day(8) & " 10:00:00','" & Format(Now.AddDays(30), "yyyy-MM-dd HH:mm:ss") & "','O',1)")
+        Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values ('D2','T1',1,'普通',@0,@1,'O',0)", Day(7) & " 10:00:00", Format(Now.AddDays(-3), "yyyy-MM-dd HH:mm:ss"))
+        Db.RunDelOrInsSQL("insert into ltxxb(读者证号,条形码,控制号,流通类型,借出时刻,限还时刻,借还标志,续借次数) values ('D1','T1',1,'普通',@0,@1,'O',1)", Day(8) & " 10:00:00", Format(Now.AddDays(30), "yyyy-MM-dd HH:mm:ss"))
     End Sub
 End Class
 

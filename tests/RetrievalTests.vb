@@ -9,9 +9,9 @@ Public Class BooksFixture
 
     Public Sub New()
         For i As Integer = 1 To 12
-            Db.RunDelOrInsSQL("insert into gzxxb(控制号,索取号,正题名,责任者,出版者,出版日期,状态,marc) values (" & i & ",'I/" & i & "','书" & i & "','作者','出版社','2026','" & If(i Mod 2 = 0, "ZY", "B2") & "'," & If(i = 1, "'" & Marc & "'", "NULL") & ")")
+            Db.RunDelOrInsSQL("insert into gzxxb(控制号,索取号,正题名,责任者,出版者,出版日期,状态,marc) values (@0,@1,@2,'作者','出版社','2026',@3,@4)", i, "I/" & i, "书" & i, If(i Mod 2 = 0, "ZY", "B2"), If(i = 1, Marc, DBNull.Value))
         Next
-        Db.RunDelOrInsSQL("insert into wxxxb(控制号,索取号,正题名,责任者,出版日期,marc) values (1,'I242/1','红楼梦','曹雪芹','1996','" & Marc & "')")
+        Db.RunDelOrInsSQL("insert into wxxxb(控制号,索取号,正题名,责任者,出版日期,marc) values (1,'I242/1','红楼梦','曹雪芹','1996',@0)", Marc)
         Db.RunDelOrInsSQL("insert into wxxxb(控制号,索取号,正题名,责任者,出版日期) values (2,'I242/2','红岩','罗广斌','1961')")
         Db.RunDelOrInsSQL("insert into tmxxb(条形码,控制号) values ('T1',1)")
         Db.RunDelOrInsSQL("insert into tmxxb(条形码,控制号) values ('T2',2)")

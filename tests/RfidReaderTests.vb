@@ -83,5 +83,7 @@ Public Class RfidReaderTests
         Dim fm As New Form3
         Assert.Equal("5", fm.TXM("20000001"))
         Assert.Equal("8", fm.TXM("99999999"))
+        '各位之和以 0 结尾时校验位为 0
+        Assert.Equal("0", fm.TXM("10000008"))
     End Sub
 End Class

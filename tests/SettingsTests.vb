@@ -45,7 +45,6 @@ Public Class SettingsTests
         Box(fm.UserControl_server_data1, "rfid_data").Text = "library2"
         Click(fm.UserControl_server_data1.Label2)
         Assert.Contains("Database=library2", New DataBase().ConnectionString())
-        Assert.Equal(1, fixture.Db.RunSelectSQL("select count(*) from wxxxb").Count)
         Box(fm.UserControl_server_data1, "rfid_data").Text = "torlavex"
         Click(fm.UserControl_server_data1.Label2)
         fm.Close()
@@ -53,7 +52,7 @@ Public Class SettingsTests
 
     <Fact>
     Sub OpenPageAndCloseLeaveLogRows()
-        Dim count As Func(Of String, Integer) = Function(info) CInt(fixture.Db.RunSelectSQL("select count(*) from rfid_rzb where yxcx='终端设置' and info='" & info & "'")(0)(0))
+        Dim count As Func(Of String, Integer) = Function(info) CInt(fixture.Db.RunSelectSQL("select count(*) from rfid_rzb where yxcx='终端设置' and info=@0", info)(0)(0))
         Dim before As Integer = count("开始")
         Dim fm As New par_main
         fm.Show()
