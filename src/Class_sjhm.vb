@@ -149,8 +149,8 @@ Public Class Class_sjhm
                 End If
             Next
 
-            ' The second character uses the same two positions as the first.
-            a8 = Mid(a8, CInt(a2), 1) & Mid(a8, CInt(a3), 1)
+            ' The second character uses positions 3 and 4 of the setting.
+            a8 = Mid(a8, CInt(a5), 1) & Mid(a8, CInt(a6), 1)
 
             b = a7 + a8
 

@@ -433,7 +433,7 @@ Public Class book_bm
         a4 = marc.marc001(kzh)
         a5 = marc.marc005()
         '取010标记内容
-        a10 = marc.marc010(a010.Text, b010.Text, d010.Text)
+        a10 = marc.marc010(Typed(a010.Text), Typed(b010.Text), Typed(d010.Text))
         '取100标记内容
         a100 = marc.marc100()
         '取101标记内容
@@ -441,21 +441,21 @@ Public Class book_bm
         '取102标记内容
         a102 = marc.marc102()
 
-        m200 = marc.marc200(a200.Text, e200.Text, h200.Text, i200.Text, f200.Text, g200.Text)
-        m205 = marc.marc205(a205.Text)
-        m210 = marc.marc210(a210.Text, c210.Text, d210.Text)
-        m215 = marc.marc215(a215.Text, d215.Text)
-        m225 = marc.marc225(a225.Text)
-        m330 = marc.marc330(a330.Text)
-        a410 = marc.marc410(a225.Text)
-        a517e = marc.marc517(e200.Text)
-        a517i = marc.marc517(i200.Text)
+        m200 = marc.marc200(Typed(a200.Text), Typed(e200.Text), Typed(h200.Text), Typed(i200.Text), Typed(f200.Text), Typed(g200.Text))
+        m205 = marc.marc205(Typed(a205.Text))
+        m210 = marc.marc210(Typed(a210.Text), Typed(c210.Text), Typed(d210.Text))
+        m215 = marc.marc215(Typed(a215.Text), Typed(d215.Text))
+        m225 = marc.marc225(Typed(a225.Text))
+        m330 = marc.marc330(Typed(a330.Text))
+        a410 = marc.marc410(Typed(a225.Text))
+        a517e = marc.marc517(Typed(e200.Text))
+        a517i = marc.marc517(Typed(i200.Text))
         a605 = marc.marc606(d905.Text)
-        a690 = marc.marc690(d905.Text)
-        a701 = marc.marc701(f200.Text)
-        a702 = marc.marc702(g200.Text)
+        a690 = marc.marc690(Typed(d905.Text))
+        a701 = marc.marc701(Typed(f200.Text))
+        a702 = marc.marc702(Typed(g200.Text))
         a801 = marc.marc801()
-        a905 = marc.marc905(d905.Text, e905.Text)
+        a905 = marc.marc905(Typed(d905.Text), Typed(e905.Text))
         ' Clearing both halves leaves out the directory entry as well as the field. Blanking only
         ' one half would shift every later start position.
         If Len(a225.Text) = 0 Then
@@ -523,9 +523,9 @@ Public Class book_bm
         Next
         value3 = Me.Label22.Text.ToString.Trim + "@"
 
-        ' Record length counts the directory plus the field data, with characters above code 256
-        ' weighed as two by LenC.
-        marcTotal = LenC(value3 & value7)
+        ' Record length counts the 24-char leader, the directory and the field data, with
+        ' characters above code 256 weighed as two by LenC.
+        marcTotal = LenC(value3 & value7) + 24
         ' 24 is the leader length. Example: 20 entries give 240 chars plus "@", so the base
         ' address is 265, written "00265".
         baseAddress = Val(Len(value3) + 24)
@@ -538,14 +538,19 @@ Public Class book_bm
         '结果变量，字符串添加使用&
         resultString = leader & value3 & value7
         ' The placeholders are swapped only after the lengths are counted. Each is one char before
-        ' and after, so the counts stay valid. Any #, @, $ or % typed into a field is converted
-        ' too. Chr(30), Chr(31) and Chr(29) are the ISO 2709 field terminator, subfield delimiter
-        ' and record terminator.
+        ' and after, so the counts stay valid. A #, @, $ or % typed into a field was marked by Typed
+        ' and is put back as typed. Chr(30), Chr(31) and Chr(29) are the ISO 2709 field terminator,
+        ' subfield delimiter and record terminator.
         resultString = Replace(resultString, "#", " "c)
         resultString = Replace(resultString, "@", Chr(30))
         resultString = Replace(resultString, "$", Chr(31))
         resultString = Replace(resultString, "%", Chr(29))
+        resultString = resultString.Replace(Chr(1), "#").Replace(Chr(2), "@").Replace(Chr(3), "$").Replace(Chr(4), "%")
         Return resultString
+    End Function
+    '将输入的 #、@、$、% 换成一个字符长的控制符，使占位符替换不改动它们
+    Private Function Typed(ByVal s As String) As String
+        Return s.Replace("#", Chr(1)).Replace("@", Chr(2)).Replace("$", Chr(3)).Replace("%", Chr(4))
     End Function
     '根据前三位内容，拆分目次字段内容
     Public Function SplitMuCi(ByVal strMuCi As String) As String()

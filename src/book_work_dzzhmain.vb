@@ -289,16 +289,21 @@ Public Class book_work_dzzhmain
                         Dim strDELSQL = "delete from dzxxb where 读者证号='" & SqlText(DeletedDZZH) & "'"
                         db.RunDelOrInsSQL(strDELSQL)
                         ok("删除成功！")
-                        ' Reloads the grid with the same search text, so the deleted reader
-                        ' disappears and the count is updated.
-                        DataGridView1.Rows.Clear()
-                        sk_lod()
                     End If
                     If dv.Count > 0 Then
                         err("有借阅未还图书不能删除")
                         Exit For
                     End If
                 Next
+                ' Once every selected row is read, reloads the grid with the same search text, so
+                ' the deleted readers disappear and the count is updated; the message above stays.
+                Dim message As String = Label3.Text
+                Dim colour As Color = Label3.ForeColor
+                DataGridView1.Rows.Clear()
+                sk_lod()
+                Label3.Text = message
+                Label3.ForeColor = colour
+                Panel9.Visible = True
 
             Else
                 ' Answering No leaves without reaching the edit check below.

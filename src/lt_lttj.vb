@@ -36,10 +36,10 @@ Public Class lt_lttj
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
         Dim dt As DataView
         DataGridView3.Rows.Clear()
-        ' The range runs from the 1st at 00:00:00 to the 28th at 23:00:00 of the current month.
+        ' The range runs from the 1st at 00:00:00 to the month's last moment.
         ' Both ends are sent as text and compared by the server.
         Dim date1 As String = Format(Now, "yyyy-MM-01 00:00:00")
-        Dim date2 As String = Format(Now, "yyyy-MM-28 23:00:00")
+        Dim date2 As String = Format(DateSerial(Now.Year, Now.Month + 1, 0), "yyyy-MM-dd 23:59:59.997")
 
         ' Sorting by 流通次数 ascending, combined with inserting at the top, puts the most-circulated
         ' title first.
@@ -68,8 +68,9 @@ Public Class lt_lttj
         DataGridView4.Rows.Clear()
 
         ' There is no ORDER BY, so the grid shows the server's row order reversed. 借阅人数 counts
-        ' distinct readers per day, and 借阅册数 includes renewals.
-        Dim sql As String = "SELECT  a.日期,a.借阅人数,a.借阅册数,b.归还人数,b.归还册数 FROM (SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期, ISNULL(count (distinct 读者证号),0) as 借阅人数, ISNULL(count(标识列),0)+ISNULL(SUM(续借次数),0) as 借阅册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 借出时刻, 23)) A,(SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期 ,ISNULL(count (distinct 读者证号),0) as 归还人数,ISNULL(COUNT(标识列), 0) AS 归还册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 借出时刻, 23)) B WHERE a.日期=b.日期"
+        ' distinct readers per day, and 借阅册数 includes renewals. Returns are counted by the day of
+        ' 归还时刻, and a day with loans but no returns shows 0.
+        Dim sql As String = "SELECT  a.日期,a.借阅人数,a.借阅册数,ISNULL(b.归还人数,0),ISNULL(b.归还册数,0) FROM (SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期, ISNULL(count (distinct 读者证号),0) as 借阅人数, ISNULL(count(标识列),0)+ISNULL(SUM(续借次数),0) as 借阅册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 借出时刻, 23)) A LEFT JOIN (SELECT CONVERT(varchar(100), 归还时刻, 23) AS 日期 ,ISNULL(count (distinct 读者证号),0) as 归还人数,ISNULL(COUNT(标识列), 0) AS 归还册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 归还时刻, 23)) B ON a.日期=b.日期"
         dt = db.RunSelectSQL(sql)
         If dt.Count > 0 Then
             For Each dr As DataRow In dt.Table.Rows
@@ -94,12 +95,12 @@ Public Class lt_lttj
         Dim dt As DataView
         DataGridView2.Rows.Clear()
         Dim date1 As String = Format(Now, "yyyy-MM-01 00:00:00")
-        Dim date2 As String = Format(Now, "yyyy-MM-28 23:00:00")
+        Dim date2 As String = Format(DateSerial(Now.Year, Now.Month + 1, 0), "yyyy-MM-dd 23:59:59.997")
 
-        ' Rows are grouped by category and by c.读者类别, so one category can appear on several rows.
+        ' Rows are grouped by category, so each category appears on one row.
         ' A loan counts under every range whose 起始分类号 to 中止分类号 contains its 索取号. Loans with 控制号 of
         ' 0 or less are left out.
-        Dim sql As String = "  select rtrim(a.类目代码) +a.类目名称  as 类目名称 ,count(b.标识列) as 册数  from xklmb a,vltxxb b,dzxxb c,wxxxb d   where b.读者证号 = c.读者证号 and b.控制号= d.控制号 and d.索取号 between a.起始分类号 and a.中止分类号 AND b.控制号>0 and  b.借出时刻  between '" & date1 & "'  and '" & date2 & "'      group by  rtrim(a.类目代码) +a.类目名称 ,c.读者类别 order by 1,2"
+        Dim sql As String = "  select rtrim(a.类目代码) +a.类目名称  as 类目名称 ,count(b.标识列) as 册数  from xklmb a,vltxxb b,dzxxb c,wxxxb d   where b.读者证号 = c.读者证号 and b.控制号= d.控制号 and d.索取号 between a.起始分类号 and a.中止分类号 AND b.控制号>0 and  b.借出时刻  between '" & date1 & "'  and '" & date2 & "'      group by  rtrim(a.类目代码) +a.类目名称 order by 1,2"
         dt = db.RunSelectSQL(sql)
         If dt.Count > 0 Then
             For Each dr As DataRow In dt.Table.Rows
@@ -118,7 +119,7 @@ Public Class lt_lttj
         Dim dt As DataView
         DataGridView1.Rows.Clear()
         Dim date1 As String = Format(Now, "yyyy-MM-01 00:00:00")
-        Dim date2 As String = Format(Now, "yyyy-MM-28 23:00:00")
+        Dim date2 As String = Format(DateSerial(Now.Year, Now.Month + 1, 0), "yyyy-MM-dd 23:59:59.997")
 
         ' These are inner joins, so a loan counts only if its reader exists in dzxxb and its 控制号
         ' exists in wxxxb.
@@ -279,11 +280,11 @@ Public Class lt_lttj
         Dim dt As DataView
         DataGridView3.Rows.Clear()
 
-        ' Both counts are grouped by the calendar day of 借出时刻; style 23 yields yyyy-mm-dd text,
-        ' which also sorts correctly with DESC. The borrowed figure adds 续借次数 to the number of
-        ' loan rows. TOP 7 with DESC keeps the seven latest days that have any loan, so days
-        ' without loans take no slot.
-        Dim sql As String = "SELECT top 7 a.日期,a.借阅册数,b.归还册数 FROM (SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期,  ISNULL(count(标识列),0)+ISNULL(SUM(续借次数),0) as 借阅册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 借出时刻, 23)) A,(SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期, ISNULL(COUNT(标识列), 0) AS 归还册数 FROM vltxxb  GROUP BY CONVERT(varchar(100), 借出时刻, 23)) B WHERE a.日期=b.日期 order by a.日期  DESC"
+        ' Loans are grouped by the calendar day of 借出时刻 and returns by that of 归还时刻; style 23
+        ' yields yyyy-mm-dd text, which also sorts correctly with DESC. The borrowed figure adds
+        ' 续借次数 to the number of loan rows. TOP 7 with DESC keeps the seven latest days that have
+        ' any loan, so days without loans take no slot.
+        Dim sql As String = "SELECT top 7 a.日期,a.借阅册数,ISNULL(b.归还册数,0) FROM (SELECT CONVERT(varchar(100), 借出时刻, 23) AS 日期,  ISNULL(count(标识列),0)+ISNULL(SUM(续借次数),0) as 借阅册数 FROM vltxxb GROUP BY CONVERT(varchar(100), 借出时刻, 23)) A LEFT JOIN (SELECT CONVERT(varchar(100), 归还时刻, 23) AS 日期, ISNULL(COUNT(标识列), 0) AS 归还册数 FROM vltxxb  GROUP BY CONVERT(varchar(100), 归还时刻, 23)) B ON a.日期=b.日期 order by a.日期  DESC"
         dt = db.RunSelectSQL(sql)
         If dt.Count > 0 Then
             For Each dr As DataRow In dt.Table.Rows

@@ -229,7 +229,8 @@ Public Class marciso
         ' or above ends at 65536 or more, so the character is returned unchanged.
         li_ascii = 65536 + Asc(as_char)
 
-        ' The bands run without gaps from 45217 to 62289, and the first band that matches wins.
+        ' The bands run without gaps from 45217 to 55289, the last first-level character, and the
+        ' first band that matches wins. A second-level character is returned unchanged.
         ' There are no bands for I, U or V, so those letters are never produced.
         If li_ascii >= 45217 And li_ascii <= 45252 Then
             getpychar = "A"
@@ -275,7 +276,7 @@ Public Class marciso
             getpychar = "X"
         ElseIf li_ascii >= 53689 And li_ascii <= 54480 Then
             getpychar = "Y"
-        ElseIf li_ascii >= 54481 And li_ascii <= 62289 Then
+        ElseIf li_ascii >= 54481 And li_ascii <= 55289 Then
             getpychar = "Z"
         Else
             getpychar = as_char

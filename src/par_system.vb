@@ -35,9 +35,9 @@ Public Class par_system
             DV_rfid_uid_c = db.RunSelectSQL(sql1_cr)
             If DV_rfid_uid_c.Count = 0 Then
                 Dim sql2 As String
-                ' Runs only when the column is absent, so repeated clicks do not fail. Rows that
-                ' already exist get NULL in wxlx, while a new table has it as ' ' not null.
-                sql2 = "alter table rfid_uid add wxlx char(50) "
+                ' Runs only when the column is absent, so repeated clicks do not fail. The column is
+                ' added as a new table has it, so rows that already exist get ' ' in wxlx.
+                sql2 = "alter table rfid_uid add wxlx char(40) default ' ' not null"
                 db.RunDelOrInsSQL(sql2)
             End If
             ' Reported whether or not a column was added.
@@ -217,11 +217,9 @@ Public Class par_system
             ' 主要用于删除视图下的全部虚表重新建立
             sql_dr = "DROP VIEW wx_txm"
             db.RunDelOrInsSQL(sql_dr)
-            ' The rebuild differs from the create branch. Here the book title becomes trimmed
-            ' title + '/' + responsible person. On a database where the view was just created, the
-            ' plain title only changes to this form on the next click.
+            ' The rebuild is the same view as the create branch.
             sql1_cr = "CREATE VIEW wx_txm  AS" & _
-                    " SELECT  wxxxb.文献类型, wxxxb.控制号,wxxxb.索取号 AS 索取号, ltrim(rtrim(wxxxb.正题名))+'/'+ltrim(rtrim(wxxxb.责任者))  AS 正题名, tmxxb.条形码,tmxxb.分配地址   FROM wxxxb,tmxxb " & _
+                    " SELECT  wxxxb.文献类型, wxxxb.控制号,wxxxb.索取号 AS 索取号, wxxxb.正题名 AS 正题名, tmxxb.条形码,tmxxb.分配地址   FROM wxxxb,tmxxb " & _
                     " WHERE  tmxxb.控制号 =wxxxb.控制号" & _
                     " union All" & _
                     " SELECT  qkxxb.文献类型,qkxxb.qkxxbid, qkxxb.索取号 AS 索取号, qkxxb.正题名 AS 正题名, qktxm.条形码,qktxm.分配地址  FROM qkxxb,qktxm" & _

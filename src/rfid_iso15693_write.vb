@@ -7,9 +7,10 @@ Public Class rfid_iso15693_write
     ''' Each block holds 4 bytes. The text is hex-encoded and padded with as many zero digits as the
     ''' field holds, and exactly DataLen blocks are written from Data, so longer text is cut off.
     ''' For example, txmh "12345" writes 31323334, 35000000, 00000000, 00000000. An unknown send
-    ''' value writes nothing.
+    ''' value writes nothing. Returns 0, or the status of the first block write that fails, after
+    ''' which no further block is written.
     ''' </summary>
-    Public Sub Iso_Write(ByVal hreader As UIntPtr, ByVal hTag As UIntPtr, ByVal iso_data As String, ByVal send As String)
+    Public Function Iso_Write(ByVal hreader As UIntPtr, ByVal hTag As UIntPtr, ByVal iso_data As String, ByVal send As String) As Integer
 
         iso_data = ConvertStringToHex(iso_data)
 
@@ -82,10 +83,11 @@ Public Class rfid_iso15693_write
             blockNumber = WriteData.GetLength(0)
 
             result = rfidlib_aip_iso15693.ISO15693_WriteSingleBlock(hreader, hTag, CType(i, UInt32), WriteData, blockNumber)
+            If result <> 0 Then Exit For
 
         Next
-
-    End Sub
+        Return result
+    End Function
     Function ConvertStringToHex(ByVal asciiString As String) As String
         Dim hex As String = ""
         For Each c As Char In asciiString

@@ -130,7 +130,7 @@ Public Class rfid_obid
         Dim field As Long
         myTableItem.SetData(67108868L, rfidcd)
         For i = rfidwx To rfidwx + rfidwz - 1 Step 1
-            ReDim data_cur_page(rfidcd)
+            ReDim data_cur_page(rfidcd - 1)
             Array.Copy(data_hex, i * rfidcd, data_cur_page, 0, rfidcd)
             field = 67108866L
             myTableItem.SetData(field, i, data_cur_page)
@@ -264,6 +264,7 @@ Public Class rfid_obid
             Return result
         Else
             For i = 0 To b.Length - 1
+                If b(i) = 0 Then Exit For
                 hex1 = Trim(b(i).ToString("X"))
                 If hex1.Length = 1 Then
                     hex1 = "0" + hex1

@@ -99,8 +99,13 @@ Public Class CataloguingTests
         WritePrivateProfileString("rfid_tsg", "rfid_tsg_flh", "SJHM", fixture.App)
         bm.f200.Text = "吴承恩"
         Leave(bm.d905)
-        WritePrivateProfileString("rfid_tsg", "rfid_tsg_flh", "", fixture.App)
         Assert.Equal("2616", bm.e905.Text)
+        '两字作者：第二字取 two 设置的第 3、4 位
+        fixture.Db.RunDelOrInsSQL("update zchcs set two=@0", "1234")
+        bm.f200.Text = "吴承"
+        Leave(bm.d905)
+        WritePrivateProfileString("rfid_tsg", "rfid_tsg_flh", "", fixture.App)
+        Assert.Equal("2623", bm.e905.Text)
     End Sub
 
     <Fact>
@@ -116,10 +121,15 @@ Public Class CataloguingTests
         Dim mc As New mcTools.McToolsClass
         mc.StandardMc = CStr(r(5))
         Assert.Equal({"红楼梦", "曹雪芹", "7-02-001234-5", "I242", "3"}, {mc.GetMcItem("200a"), mc.GetMcItem("200f"), mc.GetMcItem("010a"), mc.GetMcItem("905d"), mc.GetMcItem("905e")})
-        '再次保存更新同一条记录
-        bm.a200.Text = "红楼梦新校本"
+        '记录长度含 24 位头标区，汉字按两位计
+        Assert.Equal(CStr(r(5)).Sum(Function(c) If(AscW(c) > 256, 2, 1)), CInt(Left(CStr(r(5)), 5)))
+        '再次保存更新同一条记录；题名中的 #、% 照录
+        bm.a200.Text = "C#红楼梦 100%"
         Answer(DialogResult.OK, Sub() Click(bm.Label26))
-        Assert.Equal("红楼梦新校本", CStr(Row(bm.Label34.Text)(0)))
+        r = Row(bm.Label34.Text)
+        Assert.Equal("C#红楼梦 100%", CStr(r(0)))
+        mc.StandardMc = CStr(r(5))
+        Assert.Equal({"C#红楼梦 100%", "曹雪芹"}, {mc.GetMcItem("200a"), mc.GetMcItem("200f")})
     End Sub
 
     <Fact>

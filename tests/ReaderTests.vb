@@ -18,8 +18,10 @@ Public Class ReaderTests
     Implements IClassFixture(Of ReadersFixture)
 
     Private ReadOnly fm As New book_work_dzzhmain
+    Private ReadOnly fixture As ReadersFixture
 
     Public Sub New(ByVal fixture As ReadersFixture)
+        Me.fixture = fixture
         fm.Show()
     End Sub
 
@@ -86,8 +88,18 @@ Public Class ReaderTests
         Answer(DialogResult.No, Sub() ClickCell(fm.DataGridView1, 8, 0))
         Assert.Equal("D3", Search("D3"))
         Answer(DialogResult.Yes, Sub() ClickCell(fm.DataGridView1, 8, 0))
-        '删除后按同一检索条件重新检索
+        '删除后按同一检索条件重新检索，成功信息仍显示
         Assert.Equal(0, fm.DataGridView1.Rows.Count)
+        Assert.Equal("Success:" & vbCr & "删除成功！", fm.Label3.Text)
+        Assert.True(fm.Panel9.Visible)
         Assert.Equal("", Search("李五"))
+        '选中两行一并删除
+        For Each d As String In {"D5", "D6"}
+            fixture.Db.RunDelOrInsSQL("insert into dzxxb(读者证号,读者姓名,读者单位) values (@0,'王','四班')", d)
+        Next
+        Search("四班")
+        fm.DataGridView1.Rows(0).Selected = True
+        Answer(DialogResult.Yes, Sub() ClickCell(fm.DataGridView1, 8, 1, True))
+        Assert.Equal("", Search("四班"))
     End Sub
 End Class

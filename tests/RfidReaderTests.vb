@@ -42,8 +42,9 @@ Public Class RfidReaderTests
         r.write_mr102usb(Uid2, "I242", "01", "02", "20000001")
         Assert.Equal("20000001", r.getsysteminfo_info_txm(Uid2, 0, 2))
         Assert.Equal("I242", r.getsysteminfo_info_txm(Uid2, 12, 1))
-        Assert.Equal("02" & Chr(0) & Chr(0), r.getsysteminfo_info_txm(Uid2, 11, 1))
-        Assert.Equal(New String(Chr(0), 4), r.getsysteminfo_info_txm(Uid1, 0, 1))
+        '块中补齐的零字节不计入读出的文字
+        Assert.Equal("02", r.getsysteminfo_info_txm(Uid2, 11, 1))
+        Assert.Equal("", r.getsysteminfo_info_txm(Uid1, 0, 1))
         '标签数据保存在读写器文件中，重新打开后仍可读出
         Dim again As New rfid_obid
         again.open(1)

@@ -33,10 +33,11 @@ Module UI
     End Function
 
     ''' <summary>
-    ''' A grid cell's content clicked as a user does: its row selected first.
+    ''' A grid cell's content clicked as a user does: its row selected first, added to the rows
+    ''' already selected when shift is held.
     ''' </summary>
-    Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
-        grid.ClearSelection()
+    Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer, Optional ByVal shift As Boolean = False)
+        If Not shift Then grid.ClearSelection()
         grid.Rows(row).Selected = True
         GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
         Application.DoEvents()
