@@ -1,6 +1,5 @@
 Imports OBID
 Imports Microsoft.Win32
-Imports miniStyleCube
 
 Public Class Form3
     Dim rfid_ini_read As New rfid_ini_read

@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports books.readers
 Imports System.Data.SqlClient
 Imports torlavex.DataBase
 Imports System.Text
