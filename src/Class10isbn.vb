@@ -10,7 +10,6 @@ Public Class Class10isbn
     ''' </summary>
     Function GetDataFromhz(ByVal sqlstr As String) As String
         sqlstr = sqlstr.Replace("-", "")
-        Dim strdata As New DataBase
         Dim a As Integer
         Dim i As Integer
         Dim j As Integer
@@ -138,11 +137,9 @@ Public Class Class10isbn
     ''' </summary>
     Function GetDataFromhz1(ByVal sqlstr As String) As String
         sqlstr = sqlstr.Replace("-", "")
-        Dim b As String = ""
         Dim c As String = ""
         Dim d As String = ""
         Dim e As String = ""
-        Dim x As String = ""
 
 
         c = Mid(sqlstr, 2, 2)

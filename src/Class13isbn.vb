@@ -6,7 +6,6 @@ Public Class Class13isbn
 
     Function GetDataFromhz(ByVal sqlstr As String) As String
         sqlstr = sqlstr.Replace("-", "")
-        Dim c As Integer
         Dim f As Integer
         Dim g As Integer
         Dim h As Integer
@@ -130,11 +129,9 @@ Public Class Class13isbn
     End Function
     Function GetDataFromhz1(ByVal sqlstr As String) As String
         sqlstr = sqlstr.Replace("-", "")
-        Dim b As String = ""
         Dim c As String = ""
         Dim d As String = ""
         Dim e As String = ""
-        Dim x As String = ""
 
         ' Assumes the input starts with "9787". The result omits "978-" and starts at "7-".
         c = Mid(sqlstr, 5, 2)

@@ -7,14 +7,14 @@ Imports System.Math
 ''' </summary>
 Public Class Class_sjhm
     Function GetDataFromzjhm(ByVal sqlstr As String) As String
-        Dim dv, dv1, dv2, dv3, dv4, dv5, dv6 As DataView
+        Dim dv, dv1, dv2, dv3, dv5, dv6 As DataView
         Dim theSqlStr, theSqlStr1 As String
         Dim theDataRow1, theDataRow2 As DataRow
         Dim rds, rdss, a1, a2, a3, a4, a5, a6, a7, a8, a9, a10, a11, dq As String
-        Dim dv7, dv8, dv9, dv10, dv11, dv12, dv13, dv14 As DataView
-        Dim theSqlStr2, theSqlStr3, theSqlStr4, theSqlStr5, theSqlStr6, theSqlStr7, theSqlStr8, theSqlStr9, theSqlStr10, theSqlStr11, theSqlStr12, stds As String
+        Dim dv7, dv8, dv9, dv10, dv11 As DataView
+        Dim theSqlStr2, theSqlStr3, stds As String
         Dim dg, DH, Theselect, stlstr As String
-        Dim theDataRow3, theDataRow4, theDataRow5, theDataRow6, theDataRow7 As DataRow
+        Dim theDataRow3, theDataRow4, theDataRow5, theDataRow6 As DataRow
 
         Dim b As String = ""
         Dim ss() As String

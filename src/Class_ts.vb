@@ -26,7 +26,7 @@ Public Class Class_ts
         zt_fpdz = ""
         zt_bsfs = ""
         zt_wxlx = ""
-        Dim sql1, sql2, sql3, sql4, sql5 As String
+        Dim sql1 As String
         Dim zttable As DataView
         Dim ztdatarow As DataRow
         Dim values() As String
@@ -577,8 +577,8 @@ Public Class Class_ts
     ''' such row exists.
     ''' </summary>
     Public Function ts_fpdz(ByVal fpdz As String, ByVal dzlb As String) As String()
-        Dim values(7), sql1, sql2, jq, dzxj, sql3, ksfpdz, jsfpdz, zdh_kzh, wxlx As String
-        Dim zttable, zttable2, zttable1 As DataView
+        Dim values(7), sql1, sql2, jq, dzxj, ksfpdz, jsfpdz, zdh_kzh, wxlx As String
+        Dim zttable, zttable2 As DataView
 
         Dim tempstr(7) As String
         tempstr(0) = 0

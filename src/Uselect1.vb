@@ -131,7 +131,6 @@ Public Class Uselect1
     Private Sub DataGridView1_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
         Dim num As Integer = DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
         If num > 0 Then
-            Dim sbd As New StringBuilder
             Dim i As Integer
             For i = 0 To num - 1
                 Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
@@ -160,7 +159,6 @@ Public Class Uselect1
             MsgBox("请选择要查看的数据！")
         End If
         If num > 0 Then
-            Dim sbd As New StringBuilder
             Dim i As Integer
             For i = 0 To num - 1
                 Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
@@ -180,7 +178,6 @@ Public Class Uselect1
             MsgBox("请选择要参考的数据！")
         Else
             If num > 0 Then
-                Dim sbd As New StringBuilder
                 Dim i As Integer
                 For i = 0 To num - 1
                     Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
@@ -246,7 +243,6 @@ Public Class Uselect1
 
         Else
             If num > 0 Then
-                Dim sbd As New StringBuilder
                 Dim i As Integer
                 For i = 0 To num - 1
                     Dim myindex As Integer = DataGridView1.SelectedRows(i).Index

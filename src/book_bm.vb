@@ -333,7 +333,6 @@ Public Class book_bm
         If Len(f200.Text) > 0 Then
             h200.Text = LTrim(RTrim(h200.Text)) '清空所有空格
             Dim SQL4 As String = ""
-            Dim SQL5 As String = ""
             f200.Text = LTrim(RTrim(f200.Text))
             SQL4 = "update wxxxb set 责任者 = '" + Replace(f200.Text, "'", "''") + "' where 控制号='" & id & "'"
             db.RunDelOrInsSQL(SQL4)

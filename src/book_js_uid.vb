@@ -100,15 +100,12 @@ Public Class book_js_uid
             ' MultiSelect is off, so at most one row is counted here.
             Dim a As Integer = Me.DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
             If a > 0 Then
-                Dim b As New Text.StringBuilder
                 For i As Integer = 0 To 0 + a - 1
                     Dim c As Integer = DataGridView1.SelectedRows(i).Index
                     Dim m As Int16 = c.ToString
-                    Dim kzh, ttm, ts_type, z_marc As String
+                    Dim kzh, z_marc As String
 
                     kzh = Me.DataGridView1.Rows(m).Cells(0).Value.ToString.Trim
-
-                    ts_type = "中文图书"
 
                     '中文图书
                     z_marc = ts.wxxxb_marc(kzh)

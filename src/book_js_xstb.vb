@@ -141,14 +141,11 @@ Public Class book_js_xstb
             ' MultiSelect is False, so count is at most 1 and the loop runs once.
             Dim count As Integer = DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
             If count > 0 Then
-                Dim strb As New StringBuilder
                 For i = 0 To count - 1
                     Dim index As Integer = Me.DataGridView1.SelectedRows(i).Index
                     Dim inde As Int16 = index.ToString
                     Dim xtwcode As String
                     xtwcode = DataGridView1.Rows(inde).Cells(8).Value.ToString.Trim
-                    Dim tpflag As String
-                    tpflag = "中文图书"
                     ' A result of "0" means no record and raises the warning. Any other value is
                     ' passed on to the record form.
                     Dim flag As String = ts.gzxxb_marc(xtwcode)

@@ -187,7 +187,6 @@ Public Class book_work_dzzhmain
 
         ElseIf DeletedRowCount > 0 Then
 
-            Dim sb As New StringBuilder
             For i As Integer = 0 To DeletedRowCount - 1
                 Dim rowIndex As Integer
                 rowIndex = DataGridView1.SelectedRows(i).Index

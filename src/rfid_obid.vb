@@ -187,7 +187,6 @@ Public Class rfid_obid
     Public Function getsysteminfo_afi(ByVal uid As String) As String
         Dim g As Byte = Nothing
         Dim ta As Integer
-        Dim r_data As String = Nothing
         Dim sum As Integer = 1
         reader.SetData("03 10 08 01 01 00 00", sum)
         reader.SetData("03 10 110 00 96 00 00", uid)
@@ -202,7 +201,6 @@ Public Class rfid_obid
     Public Function getsysteminfo_dsfid(ByVal uid As String) As Integer
         Dim g As Byte = Nothing
         Dim ta As Integer
-        Dim r_data As String = Nothing
         Dim sum As Integer = 1
         reader.SetData("03 10 08 01 01 00 00", sum)
         reader.SetData("03 10 110 00 96 00 00", uid)
@@ -218,7 +216,6 @@ Public Class rfid_obid
         Dim g As Byte = Nothing
         Dim ta As Integer, i As Integer
         Dim data1 As Byte()
-        Dim r_data As String = Nothing
         Dim sum As Integer = 1
         Dim id As String
         Dim field As Long
@@ -245,8 +242,6 @@ Public Class rfid_obid
         If g = 0 Then
             g = 4
         End If
-        Dim tsguid As String = ""
-        Dim tsmc As String = ""
         Dim rfidsj1 As String
         '切分读取的数据，重新组装成字符串
         For i = 0 To rfidwz - 1
