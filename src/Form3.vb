@@ -37,7 +37,7 @@ Public Class Form3
         If a >= 10 Then
             Dim a1 As Integer = Mid(a, 1, 1)
             Dim a2 As Integer = Mid(a, 2, 1)
-            a = Val(a1) + Val(a2)
+            a = a1 + a2
         End If
         Dim b As Integer = Val(Mid(S, 2, 1))
 
@@ -47,7 +47,7 @@ Public Class Form3
         If c >= 10 Then
             Dim c1 As Integer = Mid(c, 1, 1)
             Dim c2 As Integer = Mid(c, 2, 1)
-            c = Val(c1) + Val(c2)
+            c = c1 + c2
         End If
         Dim d As Integer = Val(Mid(S, 4, 1))
 
@@ -57,7 +57,7 @@ Public Class Form3
         If e >= 10 Then
             Dim e1 As Integer = Mid(e, 1, 1)
             Dim e2 As Integer = Mid(e, 2, 1)
-            e = Val(e1) + Val(e2)
+            e = e1 + e2
         End If
         Dim f As Integer = Val(Mid(S, 6, 1))
 
@@ -67,7 +67,7 @@ Public Class Form3
         If g >= 10 Then
             Dim g1 As Integer = Mid(g, 1, 1)
             Dim g2 As Integer = Mid(g, 2, 1)
-            g = Val(g1) + Val(g2)
+            g = g1 + g2
         End If
         Dim h As Integer = Val(Mid(S, 8, 1))
 

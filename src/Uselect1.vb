@@ -134,10 +134,8 @@ Public Class Uselect1
             Dim i As Integer
             For i = 0 To num - 1
                 Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
-                ' The index goes through a string into a Short, so it must stay at or below 32767.
-                Dim myIndex1 As Short = myindex.ToString()
                 Dim address As String
-                address = DataGridView1.Rows.Item(myIndex1).Cells(0).Value.ToString()
+                address = DataGridView1.Rows.Item(myindex).Cells(0).Value.ToString()
                 ' The last selected row decides the state: a 套录库 row turns off copying, and a 中央库
                 ' row turns it back on.
                 If address = "套录库" Then
@@ -162,11 +160,10 @@ Public Class Uselect1
             Dim i As Integer
             For i = 0 To num - 1
                 Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
-                Dim myIndex1 As Short = myindex.ToString()
 
                 Dim marc As New book_marc
                 ' Opens one book_marc window for each selected row.
-                marc.Label1.Text = DataGridView1.Rows.Item(myIndex1).Cells(6).Value.ToString().Trim()
+                marc.Label1.Text = DataGridView1.Rows.Item(myindex).Cells(6).Value.ToString().Trim()
                 marc.Show()
             Next
         End If
@@ -181,10 +178,9 @@ Public Class Uselect1
                 Dim i As Integer
                 For i = 0 To num - 1
                     Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
-                    Dim myIndex1 As Short = myindex.ToString()
                     ' With several selected rows, Label10 ends up holding the marc of the last
                     ' one.
-                    Label10.Text = DataGridView1.Rows.Item(myIndex1).Cells(6).Value.ToString().Trim()
+                    Label10.Text = DataGridView1.Rows.Item(myindex).Cells(6).Value.ToString().Trim()
 
                     ' Reserves a control number by inserting a placeholder row with MAX(控制号)+1, so
                     ' the next MAX call returns a higher value. One row is inserted per selected
@@ -246,11 +242,10 @@ Public Class Uselect1
                 Dim i As Integer
                 For i = 0 To num - 1
                     Dim myindex As Integer = DataGridView1.SelectedRows(i).Index
-                    Dim myIndex1 As Short = myindex.ToString()
-                    Label10.Text = DataGridView1.Rows.Item(myIndex1).Cells(6).Value.ToString().Trim()
+                    Label10.Text = DataGridView1.Rows.Item(myindex).Cells(6).Value.ToString().Trim()
                     ' A copy reuses the row's 标识列 as the control number and inserts nothing,
                     ' unlike the reference path.
-                    Label9.Text = DataGridView1.Rows.Item(myIndex1).Cells(5).Value.ToString().Trim()
+                    Label9.Text = DataGridView1.Rows.Item(myindex).Cells(5).Value.ToString().Trim()
 
 
                 Next

@@ -102,10 +102,9 @@ Public Class book_js_uid
             If a > 0 Then
                 For i As Integer = 0 To 0 + a - 1
                     Dim c As Integer = DataGridView1.SelectedRows(i).Index
-                    Dim m As Int16 = c.ToString
                     Dim kzh, z_marc As String
 
-                    kzh = Me.DataGridView1.Rows(m).Cells(0).Value.ToString.Trim
+                    kzh = Me.DataGridView1.Rows(c).Cells(0).Value.ToString.Trim
 
                     '中文图书
                     z_marc = ts.wxxxb_marc(kzh)

@@ -143,9 +143,8 @@ Public Class book_js_xstb
             If count > 0 Then
                 For i = 0 To count - 1
                     Dim index As Integer = Me.DataGridView1.SelectedRows(i).Index
-                    Dim inde As Int16 = index.ToString
                     Dim xtwcode As String
-                    xtwcode = DataGridView1.Rows(inde).Cells(8).Value.ToString.Trim
+                    xtwcode = DataGridView1.Rows(index).Cells(8).Value.ToString.Trim
                     ' A result of "0" means no record and raises the warning. Any other value is
                     ' passed on to the record form.
                     Dim flag As String = ts.gzxxb_marc(xtwcode)

@@ -190,8 +190,7 @@ Public Class book_work_dzzhmain
             For i As Integer = 0 To DeletedRowCount - 1
                 Dim rowIndex As Integer
                 rowIndex = DataGridView1.SelectedRows(i).Index
-                Dim SelectNumInDataGridView1 As Int16 = CType(rowIndex.ToString, Int16)
-                Dim DeletedDZZH As String = DataGridView1.Rows(SelectNumInDataGridView1).Cells(0).Value.ToString.Trim
+                Dim DeletedDZZH As String = DataGridView1.Rows(rowIndex).Cells(0).Value.ToString.Trim
                 Dim strSQL As String = "select 读者证号 from vjyxxb where 读者证号='" & SqlText(DeletedDZZH) & "' "
                 Dim dv As DataView = db.RunSelectSQL(strSQL)
                 ' A reader with any row in vjyxxb still has books out and is never deleted.
@@ -279,8 +278,7 @@ Public Class book_work_dzzhmain
                 For i As Integer = 0 To DeletedRowCount - 1
                     Dim rowIndex As Integer
                     rowIndex = DataGridView1.SelectedRows(i).Index
-                    Dim SelectNumInDataGridView1 As Int16 = CType(rowIndex.ToString, Int16)
-                    Dim DeletedDZZH As String = DataGridView1.Rows(SelectNumInDataGridView1).Cells(0).Value.ToString.Trim
+                    Dim DeletedDZZH As String = DataGridView1.Rows(rowIndex).Cells(0).Value.ToString.Trim
                     Dim strSQL As String = "select 读者证号 from vjyxxb where 读者证号='" & SqlText(DeletedDZZH) & "' "
                     Dim dv As DataView = db.RunSelectSQL(strSQL)
                     If dv.Count = 0 Then
@@ -314,8 +312,7 @@ Public Class book_work_dzzhmain
             For i As Integer = 0 To DeletedRowCount - 1
                 Dim rowIndex As Integer
                 rowIndex = DataGridView1.SelectedRows(i).Index
-                Dim SelectNumInDataGridView1 As Int16 = CType(rowIndex.ToString, Int16)
-                Dim DeletedDZZH As String = DataGridView1.Rows(SelectNumInDataGridView1).Cells(0).Value.ToString.Trim
+                Dim DeletedDZZH As String = DataGridView1.Rows(rowIndex).Cells(0).Value.ToString.Trim
                 Dim rfid_dzzh_edit As New rfid_dzzh_edit
                 rfid_dzzh_edit.Label7.Text = DeletedDZZH
                 rfid_dzzh_edit.Show()

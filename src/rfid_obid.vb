@@ -38,10 +38,10 @@ Public Class rfid_obid
             reader.SendProtocol(&HB0)
             Dim table_num As Integer = reader.GetTableLength(2)
             If table_num = 0 Then
-                g = CStr(0)
+                g = "0"
             End If
             If table_num > 1 Then
-                g = CStr(2)
+                g = "2"
             End If
             If table_num = 1 Then
                 ReDim data1(table_num)
