@@ -119,13 +119,6 @@ Public Class Class_sjhm
                 If a7 = " " Then
                     a7 = "****"
                 End If
-
-                If a7 <> "" Then
-
-                    a7 = a7
-
-
-                End If
             Next
             ' A position past the end of the code makes Mid return "", so a short or missing code
             ' gives a shorter result instead of an error.
@@ -139,13 +132,6 @@ Public Class Class_sjhm
 
                 If a8 = " " Then
                     a8 = "****"
-                End If
-
-                If a8 <> "" Then
-
-                    a8 = a8
-
-
                 End If
             Next
 
@@ -203,13 +189,6 @@ Public Class Class_sjhm
                 If a7 = " " Then
                     a7 = "****"
                 End If
-
-                If a7 <> "" Then
-
-                    a7 = a7
-
-
-                End If
             Next
             a7 = Mid(a7, CInt(a1), 1) & Mid(a7, CInt(a2), 1)
 
@@ -221,13 +200,6 @@ Public Class Class_sjhm
 
                 If a8 = " " Then
                     a8 = "****"
-                End If
-
-                If a8 <> "" Then
-
-                    a8 = a8
-
-
                 End If
             Next
 
@@ -241,13 +213,6 @@ Public Class Class_sjhm
 
                 If dq = " " Then
                     dq = "****"
-                End If
-
-                If dq <> "" Then
-
-                    dq = dq
-
-
                 End If
             Next
 
@@ -309,12 +274,6 @@ Public Class Class_sjhm
                 If a9 = " " Then
                     a9 = "****"
                 End If
-
-                If a9 <> "" Then
-
-                    a9 = a9
-
-                End If
             Next
 
             a9 = Mid(a9, CInt(a1), 1)
@@ -330,13 +289,6 @@ Public Class Class_sjhm
 
                 If a10 = " " Then
                     a10 = "****"
-                End If
-
-                If a10 <> "" Then
-
-                    a10 = a10
-
-
                 End If
 
             Next
@@ -356,13 +308,6 @@ Public Class Class_sjhm
                     a11 = "****"
                 End If
 
-                If a11 <> "" Then
-
-                    a11 = a11
-
-
-                End If
-
             Next
 
             a11 = Mid(a11, CInt(a3), 1)
@@ -378,13 +323,6 @@ Public Class Class_sjhm
 
                 If stlstr = " " Then
                     stlstr = "****"
-                End If
-
-                If Not (stlstr = "") Then
-
-                    stlstr = stlstr
-
-
                 End If
 
             Next
