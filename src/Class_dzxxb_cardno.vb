@@ -192,10 +192,9 @@ Public Class Class_dzxxb_cardno
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function jyxxb_txxm_dzxxb(ByVal txxm As String, ByVal cardno As String)
-        ' Slots follow the SELECT column order, not these names: 0 索取号, 1 正题名, 2 条形码, 3 分配地址, 4
-        ' 操作结果 (always empty), 5 流通类型, 6 控制号, 7 文献类型, 8 读者证号, 9 读者姓名, 10 借出时刻, 11 应还时刻.
-        Dim ydxsy, sqh, zts, txm, fpdz, czjg, ltlx, kzh, wxlx, dzzh, dzxm, jcsj As String
-        ydxsy = 0 & ""
+        ' Slots follow the SELECT column order: 0 索取号, 1 正题名, 2 条形码, 3 分配地址, 4 操作结果 (always
+        ' empty), 5 流通类型, 6 控制号, 7 文献类型, 8 读者证号, 9 读者姓名, 10 借出时刻, 11 应还时刻.
+        Dim sqh, zts, txm, fpdz, czjg, ltlx, kzh, wxlx, dzzh, dzxm, jcsj, yhsj As String
         sqh = 0 & ""
         zts = 0 & ""
         txm = 0 & ""
@@ -207,6 +206,7 @@ Public Class Class_dzxxb_cardno
         dzzh = 0 & ""
         dzxm = 0 & ""
         jcsj = 0 & ""
+        yhsj = 0 & ""
         Dim rsdata() As String = New String() {0 & ""}
 
         Dim rows As DataView
@@ -218,18 +218,18 @@ Public Class Class_dzxxb_cardno
         ' No loan gives "0" slots with "-1" in slot 12.
         If rows.Count = 0 Then
             ReDim rsdata(12)
-            rsdata(0) = ydxsy
-            rsdata(1) = sqh
-            rsdata(2) = zts
-            rsdata(3) = txm
-            rsdata(4) = fpdz
-            rsdata(5) = czjg
-            rsdata(6) = ltlx
-            rsdata(7) = kzh
-            rsdata(8) = wxlx
-            rsdata(9) = dzzh
-            rsdata(10) = dzxm
-            rsdata(11) = jcsj
+            rsdata(0) = sqh
+            rsdata(1) = zts
+            rsdata(2) = txm
+            rsdata(3) = fpdz
+            rsdata(4) = czjg
+            rsdata(5) = ltlx
+            rsdata(6) = kzh
+            rsdata(7) = wxlx
+            rsdata(8) = dzzh
+            rsdata(9) = dzxm
+            rsdata(10) = jcsj
+            rsdata(11) = yhsj
             rsdata(12) = -1 & ""
         End If
 
@@ -238,32 +238,32 @@ Public Class Class_dzxxb_cardno
         If rows.Count = 1 Then
 
             For Each rs In rows.Table.Rows
-                ydxsy = rs(0).ToString().Trim
-                sqh = rs(1).ToString().Trim
-                zts = rs(2).ToString().Trim
-                txm = rs(3).ToString().Trim
-                fpdz = rs(4).ToString().Trim
-                czjg = rs(5).ToString().Trim
-                ltlx = rs(6).ToString().Trim
-                kzh = rs(7).ToString().Trim
-                wxlx = rs(8).ToString().Trim
-                dzzh = rs(9).ToString().Trim
-                dzxm = rs(10).ToString().Trim
-                jcsj = rs(11).ToString().Trim
+                sqh = rs(0).ToString().Trim
+                zts = rs(1).ToString().Trim
+                txm = rs(2).ToString().Trim
+                fpdz = rs(3).ToString().Trim
+                czjg = rs(4).ToString().Trim
+                ltlx = rs(5).ToString().Trim
+                kzh = rs(6).ToString().Trim
+                wxlx = rs(7).ToString().Trim
+                dzzh = rs(8).ToString().Trim
+                dzxm = rs(9).ToString().Trim
+                jcsj = rs(10).ToString().Trim
+                yhsj = rs(11).ToString().Trim
             Next
             ReDim rsdata(12)
-            rsdata(0) = ydxsy
-            rsdata(1) = sqh
-            rsdata(2) = zts
-            rsdata(3) = txm
-            rsdata(4) = fpdz
-            rsdata(5) = czjg
-            rsdata(6) = ltlx
-            rsdata(7) = kzh
-            rsdata(8) = wxlx
-            rsdata(9) = dzzh
-            rsdata(10) = dzxm
-            rsdata(11) = jcsj
+            rsdata(0) = sqh
+            rsdata(1) = zts
+            rsdata(2) = txm
+            rsdata(3) = fpdz
+            rsdata(4) = czjg
+            rsdata(5) = ltlx
+            rsdata(6) = kzh
+            rsdata(7) = wxlx
+            rsdata(8) = dzzh
+            rsdata(9) = dzxm
+            rsdata(10) = jcsj
+            rsdata(11) = yhsj
             rsdata(12) = 0 & ""
         End If
 

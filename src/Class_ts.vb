@@ -16,7 +16,7 @@ Public Class Class_ts
     ''' entry 0 before reading entries 5 or 6.
     ''' </summary>
     Public Function wx_txm(ByVal txm As String) As String()
-        Dim zt_kzh, zt_sqh, zt_tmz, zt_fpdz, zt_bsfs, zt_wxlx As String
+        Dim zt_kzh, zt_sqh, zt_tmz, zt_fpdz, zt_wxlx As String
         '----wx_txm查询返回值------
         'zzh_ick(0),kzh(1),sqh(2),tmz(3),txm(4),fpdz(5),wxlx(6)
 
@@ -24,7 +24,6 @@ Public Class Class_ts
         zt_sqh = ""
         zt_tmz = ""
         zt_fpdz = ""
-        zt_bsfs = ""
         zt_wxlx = ""
         Dim sql1 As String
         Dim zttable As DataView
@@ -55,7 +54,7 @@ Public Class Class_ts
                 zt_fpdz = ztdatarow(4).ToString.Trim
                 ' Column 5 is the document type and goes to entry 6, after the location in entry
                 ' 5.
-                zt_bsfs = ztdatarow(5).ToString.Trim
+                zt_wxlx = ztdatarow(5).ToString.Trim
 
             Next
             Dim tempStr(6) As String
@@ -65,7 +64,7 @@ Public Class Class_ts
             tempStr(3) = zt_tmz
             tempStr(4) = txm
             tempStr(5) = zt_fpdz
-            tempStr(6) = zt_bsfs
+            tempStr(6) = zt_wxlx
             values = tempStr
         End If
 
@@ -577,7 +576,7 @@ Public Class Class_ts
     ''' such row exists.
     ''' </summary>
     Public Function ts_fpdz(ByVal fpdz As String, ByVal dzlb As String) As String()
-        Dim values(7), sql1, sql2, jq, dzxj, ksfpdz, jsfpdz, zdh_kzh, wxlx As String
+        Dim values(7), sql1, sql2, zz_dz_xj, zz_dz_xjq, zz_dz_fpdz, zz_dz_jq, zz_dz_lb, zz_ltlx As String
         Dim zttable, zttable2 As DataView
 
         Dim tempstr(7) As String
@@ -590,12 +589,12 @@ Public Class Class_ts
         tempstr(6) = 0
         tempstr(7) = 0
         values = tempstr
-        zdh_kzh = ""
-        ksfpdz = ""
-        jsfpdz = ""
-        jq = ""
-        dzxj = ""
-        wxlx = ""
+        zz_dz_lb = ""
+        zz_dz_fpdz = ""
+        zz_dz_jq = ""
+        zz_dz_xj = ""
+        zz_dz_xjq = ""
+        zz_ltlx = ""
         sql2 = "select   dz_lb,dz_fpdz,dz_jq,dz_xj,dz_xjq,ltlx from lt_jq where dz_fpdz= '*' and dz_lb='" & SqlText(dzlb) & "'  order by id"
         zttable2 = db.RunSelectSQL(sql2)
         If zttable2.Count = 0 Then
@@ -606,34 +605,32 @@ Public Class Class_ts
                 ' "-1" means the category has neither a wildcard rule nor one for this location;
                 ' the other entries are "".
                 tempstr1(0) = -1
-                tempstr1(1) = zdh_kzh
-                tempstr1(2) = ksfpdz
-                tempstr1(3) = jsfpdz
-                tempstr1(4) = jq
-                tempstr1(5) = dzxj
-                tempstr1(6) = wxlx
+                tempstr1(1) = zz_dz_lb
+                tempstr1(2) = zz_dz_fpdz
+                tempstr1(3) = zz_dz_jq
+                tempstr1(4) = zz_dz_xj
+                tempstr1(5) = zz_dz_xjq
+                tempstr1(6) = zz_ltlx
                 values = tempstr1
             End If
 
             If zttable.Count > 0 Then
                 ' Rows are ordered by id, so the highest id wins when several match.
                 For Each ztdatarow As DataRow In zttable.Table.Rows
-                    zdh_kzh = ztdatarow(0).ToString.Trim
-                    ksfpdz = ztdatarow(1).ToString.Trim
-                    jsfpdz = ztdatarow(2).ToString.Trim
-                    jq = ztdatarow(3).ToString.Trim
-                    dzxj = ztdatarow(4).ToString.Trim
-                    wxlx = ztdatarow(5).ToString.Trim
-                    ' Entries 1 to 6 hold dz_lb, dz_fpdz, dz_jq, dz_xj, dz_xjq and ltlx in column
-                    ' order, not in the order the variable names suggest.
+                    zz_dz_lb = ztdatarow(0).ToString.Trim
+                    zz_dz_fpdz = ztdatarow(1).ToString.Trim
+                    zz_dz_jq = ztdatarow(2).ToString.Trim
+                    zz_dz_xj = ztdatarow(3).ToString.Trim
+                    zz_dz_xjq = ztdatarow(4).ToString.Trim
+                    zz_ltlx = ztdatarow(5).ToString.Trim
                     Dim tempstr1(6) As String
                     tempstr1(0) = 0
-                    tempstr1(1) = zdh_kzh
-                    tempstr1(2) = ksfpdz
-                    tempstr1(3) = jsfpdz
-                    tempstr1(4) = jq
-                    tempstr1(5) = dzxj
-                    tempstr1(6) = wxlx
+                    tempstr1(1) = zz_dz_lb
+                    tempstr1(2) = zz_dz_fpdz
+                    tempstr1(3) = zz_dz_jq
+                    tempstr1(4) = zz_dz_xj
+                    tempstr1(5) = zz_dz_xjq
+                    tempstr1(6) = zz_ltlx
                     values = tempstr1
                 Next
             End If
@@ -642,20 +639,20 @@ Public Class Class_ts
 
         If zttable2.Count > 0 Then
             For Each ztdatarow1 As DataRow In zttable2.Table.Rows
-                zdh_kzh = ztdatarow1(0).ToString.Trim
-                ksfpdz = ztdatarow1(1).ToString.Trim
-                jsfpdz = ztdatarow1(2).ToString.Trim
-                jq = ztdatarow1(3).ToString.Trim
-                dzxj = ztdatarow1(4).ToString.Trim
-                wxlx = ztdatarow1(5).ToString.Trim
+                zz_dz_lb = ztdatarow1(0).ToString.Trim
+                zz_dz_fpdz = ztdatarow1(1).ToString.Trim
+                zz_dz_jq = ztdatarow1(2).ToString.Trim
+                zz_dz_xj = ztdatarow1(3).ToString.Trim
+                zz_dz_xjq = ztdatarow1(4).ToString.Trim
+                zz_ltlx = ztdatarow1(5).ToString.Trim
                 Dim tempstr1(6) As String
                 tempstr1(0) = 0
-                tempstr1(1) = zdh_kzh
-                tempstr1(2) = ksfpdz
-                tempstr1(3) = jsfpdz
-                tempstr1(4) = jq
-                tempstr1(5) = dzxj
-                tempstr1(6) = wxlx
+                tempstr1(1) = zz_dz_lb
+                tempstr1(2) = zz_dz_fpdz
+                tempstr1(3) = zz_dz_jq
+                tempstr1(4) = zz_dz_xj
+                tempstr1(5) = zz_dz_xjq
+                tempstr1(6) = zz_ltlx
                 values = tempstr1
             Next
         End If

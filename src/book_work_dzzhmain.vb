@@ -308,13 +308,13 @@ Public Class book_work_dzzhmain
         End If
         ' Opens one edit form per selected row and passes that row's 读者证号 through Label7.
         If DataGridView1.Columns(e.ColumnIndex).Name = "修改" Then
-            Dim DeletedRowCount As Integer = DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
-            For i As Integer = 0 To DeletedRowCount - 1
+            Dim SelectedRowCount As Integer = DataGridView1.Rows.GetRowCount(DataGridViewElementStates.Selected)
+            For i As Integer = 0 To SelectedRowCount - 1
                 Dim rowIndex As Integer
                 rowIndex = DataGridView1.SelectedRows(i).Index
-                Dim DeletedDZZH As String = DataGridView1.Rows(rowIndex).Cells(0).Value.ToString.Trim
+                Dim SelectedDZZH As String = DataGridView1.Rows(rowIndex).Cells(0).Value.ToString.Trim
                 Dim rfid_dzzh_edit As New rfid_dzzh_edit
-                rfid_dzzh_edit.Label7.Text = DeletedDZZH
+                rfid_dzzh_edit.Label7.Text = SelectedDZZH
                 rfid_dzzh_edit.Show()
             Next
         End If
