@@ -16,7 +16,7 @@ Module Module_epson
     Declare Function ASCII_SetComPortParam Lib "regoMPTWin.dll" (ByVal botelv As Int32) As Int32
 
     ''''string 打印
-    Declare Function ASCII_SendString Lib "regoMPTWin.dll" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByRef botelv As String) As Int32
+    Declare Function ASCII_SendString Lib "regoMPTWin.dll" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByRef text As String) As Int32
 
     ''''换行数 iLines:一次性可以向前换n行
     Declare Function ASCII_PrintLF Lib "regoMPTWin.dll" (ByVal iLines As Int32) As Int32

@@ -5,20 +5,20 @@ Public Class rfid_iso15693_read
     ''' </summary>
     Public Function Iso_read(ByVal hreader As UIntPtr, ByVal hTag As UIntPtr, ByVal send As String) As String
 
-        Dim uid_str As String = ""
+        Dim value As String = ""
 
-        Dim uuid As Byte()
+        Dim buffer As Byte()
         Dim Data As Integer
         Dim DataLen As Integer
-        Dim startblk As UInt32
-        Dim uuidlen As UInt32
+        Dim blocksRead As UInt32
+        Dim bufferSize As UInt32
         Dim ReadDataLen As UInt32
         Dim blocks As UInt32
         Dim blen As UInt32
         Dim result As Integer
 
 
-        startblk = 0
+        blocksRead = 0
         If send = ("txmh") Then
             Data = 0 '读取条形码单元块开始地址
             DataLen = 4 '读取条形码单元块长度
@@ -53,23 +53,21 @@ Public Class rfid_iso15693_read
         blen = DataLen
 
         ' 41 bytes holds the largest request: ssh reads 8 blocks of 5 bytes each, 40 bytes.
-        uuid = New Byte(40) {}
-        uuidlen = uuid.GetLength(0)
+        buffer = New Byte(40) {}
+        bufferSize = buffer.GetLength(0)
         ReadDataLen = 0
 
-        result = rfidlib_aip_iso15693.ISO15693_ReadMultiBlocks(hreader, hTag, 1, blocks, blen, startblk, uuid, uuidlen, ReadDataLen)
+        result = rfidlib_aip_iso15693.ISO15693_ReadMultiBlocks(hreader, hTag, 1, blocks, blen, blocksRead, buffer, bufferSize, ReadDataLen)
 
         Dim temp As String
-        temp = (BitConverter.ToString(uuid, 0, ReadDataLen)).Replace("-", String.Empty)
+        temp = (BitConverter.ToString(buffer, 0, ReadDataLen)).Replace("-", String.Empty)
         If temp = ("") Then
-            uid_str = temp
+            value = temp
         End If
         If Len(temp) > 0 Then
-            Dim uid_str_string As String
-            uid_str_string = hextostring(temp, CInt(blen))
-            uid_str = uid_str_string
+            value = hextostring(temp, CInt(blen))
         End If
-        Return uid_str
+        Return value
 
     End Function
     ''' <summary>

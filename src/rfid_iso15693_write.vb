@@ -17,7 +17,7 @@ Public Class rfid_iso15693_write
         Dim i As Integer
         Dim Data As Integer
         Dim DataLen As Integer
-        Dim blockNumber As UInt32
+        Dim blockSize As UInt32
         Dim result As Integer
         Dim WriteData As Byte()
         Dim tt As String
@@ -80,9 +80,9 @@ Public Class rfid_iso15693_write
             WriteData = StringToByteArrayFastest(g)
 
 
-            blockNumber = WriteData.GetLength(0)
+            blockSize = WriteData.GetLength(0)
 
-            result = rfidlib_aip_iso15693.ISO15693_WriteSingleBlock(hreader, hTag, CType(i, UInt32), WriteData, blockNumber)
+            result = rfidlib_aip_iso15693.ISO15693_WriteSingleBlock(hreader, hTag, CType(i, UInt32), WriteData, blockSize)
             If result <> 0 Then Exit For
 
         Next
