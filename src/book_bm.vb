@@ -146,7 +146,7 @@ Public Class book_bm
 
         Dim iSelect As String '定义查询数据记录SQL语句变量
         Dim dv As DataView  '数据视图变量，用于存放数据表数据的变量
-        Dim rsOclIbm As DataRow '定义DataRow数据表记录字段变量 
+        Dim rs As DataRow '定义DataRow数据表记录字段变量 
 
         iSelect = "select o_cbz,o_cbd from cbszd where o_ISBN='" + Replace(value10, "'", "''") + "' "
         dv = db.RunSelectSQL(iSelect) '调用数据库运行select函数检索出版社数据表
@@ -158,9 +158,9 @@ Public Class book_bm
         End If
         If dv.Count > 0 Then
             '遍历数据记录
-            For Each rsOclIbm In dv.Table.Rows
-                Me.a210.Text = rsOclIbm(0).ToString.Trim
-                Me.c210.Text = rsOclIbm(1).ToString.Trim
+            For Each rs In dv.Table.Rows
+                Me.a210.Text = rs(0).ToString.Trim
+                Me.c210.Text = rs(1).ToString.Trim
 
             Next
         End If
@@ -211,7 +211,7 @@ Public Class book_bm
 
         Dim iSelect As String '定义查询数据记录SQL语句变量
         Dim dv As DataView  '数据视图变量，用于存放数据表数据的变量
-        Dim rsOclIbm As DataRow '定义DataRow数据表记录字段变量 
+        Dim rs As DataRow '定义DataRow数据表记录字段变量 
         Dim strid As String  '定义分类号变量
         strid = Me.d905.Text + "/"
         Dim strid1 As String '定义临时分类号
@@ -226,8 +226,8 @@ Public Class book_bm
         End If
         If dv.Count > 0 Then
             '遍历数据记录
-            For Each rsOclIbm In dv.Table.Rows
-                strid1 = Val(rsOclIbm(0).ToString.Trim)
+            For Each rs In dv.Table.Rows
+                strid1 = Val(rs(0).ToString.Trim)
                 e905.Text = strid1 + 1
             Next
         End If
@@ -368,12 +368,12 @@ Public Class book_bm
         End If
         If (Len(d010.Text) > 0) Then '获得方式
             d010.Text = LTrim(RTrim(d010.Text))
-            Dim nyd010get As String = d010.Text
-            nyd010get = Replace(nyd010get, "CNY", "")
-            nyd010get = Replace(nyd010get, "￥", "")
+            Dim value010 As String = d010.Text
+            value010 = Replace(value010, "CNY", "")
+            value010 = Replace(value010, "￥", "")
             ' Str always writes "." as the decimal point, which keeps the SQL number
             ' culture-independent. Its leading sign space is trimmed off.
-            Dim sql26 As String = "update wxxxb set 获得方式 = " + Str(Val(nyd010get)).Trim + " where 控制号='" & id & "'"
+            Dim sql26 As String = "update wxxxb set 获得方式 = " + Str(Val(value010)).Trim + " where 控制号='" & id & "'"
             db.RunDelOrInsSQL(sql26)
         End If
         '页数

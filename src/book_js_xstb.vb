@@ -143,21 +143,21 @@ Public Class book_js_xstb
             If count > 0 Then
                 For i = 0 To count - 1
                     Dim index As Integer = Me.DataGridView1.SelectedRows(i).Index
-                    Dim xtwcode As String
-                    xtwcode = DataGridView1.Rows(index).Cells(8).Value.ToString.Trim
+                    Dim kzh As String
+                    kzh = DataGridView1.Rows(index).Cells(8).Value.ToString.Trim
                     ' A result of "0" means no record and raises the warning. Any other value is
                     ' passed on to the record form.
-                    Dim flag As String = ts.gzxxb_marc(xtwcode)
+                    Dim z_marc As String = ts.gzxxb_marc(kzh)
 
-                    Select Case flag
+                    Select Case z_marc
                         Case Is <> "0"
                             Dim marc_form As New book_work_marc
-                            marc_form.Label2.Text = xtwcode
-                            marc_form.Label3.Text = flag
+                            marc_form.Label2.Text = kzh
+                            marc_form.Label3.Text = z_marc
                             marc_form.Show()
                     End Select
 
-                    Select Case flag
+                    Select Case z_marc
                         Case Is = "0"
                             err("该数据无marc记录")
                             Exit Sub

@@ -6,23 +6,23 @@ Public Class marciso
     Public Function marc_w(ByVal marc As String) As String()
         Dim i As Integer, j As Integer
         Dim ISBN As String = ""
+        Dim BINDING As String = ""
         Dim PRICE As String = ""
-        Dim ORIGINATECODE As String = ""
         Dim TITLEMAIN As String = ""
         Dim TITLEOTHER As String = ""
         Dim TITLECI As String = ""
         Dim TITLESTR As String = ""
         Dim MAJORPERSON As String = ""
         Dim OTHERPERSON As String = ""
-        Dim RESPONSIBILITY As String = ""
+        Dim EDITION As String = ""
         Dim PLACE As String = ""
         Dim PRESS As String = ""
         Dim PUBDATE As String = ""
         Dim PHYSICS As String = ""
         Dim SIZE As String = ""
-        Dim ASSU As String = ""
+        Dim SERIES As String = ""
+        Dim CLASSNO As String = ""
         Dim ZHAIYAO As String = ""
-        Dim CONTENTLIST As String = ""
         Dim marc_arr As String() = New String(17) {}
 
         Dim fieldarr As String()
@@ -50,10 +50,10 @@ Public Class marciso
                             ISBN = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
                         End If
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "b" Then
-                            PRICE = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            BINDING = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
                         End If
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "d" Then
-                            ORIGINATECODE = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            PRICE = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
                         End If
                     Next
                 Case "200"
@@ -84,7 +84,7 @@ Public Class marciso
                     fieldarr = marcarray(i).ToString.Trim.Split("|")
                     For j = 0 To fieldarr.Length - 1
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "a" Then
-                            RESPONSIBILITY = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            EDITION = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
 
                         End If
                     Next
@@ -123,7 +123,7 @@ Public Class marciso
                     fieldarr = marcarray(i).ToString.Trim.Split("|")
                     For j = 0 To fieldarr.Length - 1
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "a" Then
-                            ASSU = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            SERIES = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
 
                         End If
 
@@ -134,8 +134,7 @@ Public Class marciso
                     fieldarr = marcarray(i).ToString.Trim.Split("|")
                     For j = 0 To fieldarr.Length - 1
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "a" Then
-                            ' Tag 690 is stored in ZHAIYAO and is returned at index 16.
-                            ZHAIYAO = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            CLASSNO = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
 
                         End If
 
@@ -146,7 +145,7 @@ Public Class marciso
                     fieldarr = marcarray(i).ToString.Trim.Split("|")
                     For j = 0 To fieldarr.Length - 1
                         If Mid(fieldarr(j).ToString.Trim, 1, 1) = "a" Then
-                            CONTENTLIST = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
+                            ZHAIYAO = Mid(fieldarr(j).ToString.Trim, 3, fieldarr(j).Length)
 
                         End If
 
@@ -159,23 +158,23 @@ Public Class marciso
         ' Each value is identified only by its position in the returned array. This 0 to 17 order
         ' must match every place that reads the array.
         marc_arr(0) = ISBN
-        marc_arr(1) = PRICE
-        marc_arr(2) = ORIGINATECODE
+        marc_arr(1) = BINDING
+        marc_arr(2) = PRICE
         marc_arr(3) = TITLEMAIN
         marc_arr(4) = TITLEOTHER
         marc_arr(5) = TITLECI
         marc_arr(6) = TITLESTR
         marc_arr(7) = MAJORPERSON
         marc_arr(8) = OTHERPERSON
-        marc_arr(9) = RESPONSIBILITY
+        marc_arr(9) = EDITION
         marc_arr(10) = PLACE
         marc_arr(11) = PRESS
         marc_arr(12) = PUBDATE
         marc_arr(13) = PHYSICS
         marc_arr(14) = SIZE
-        marc_arr(15) = ASSU
-        marc_arr(16) = ZHAIYAO
-        marc_arr(17) = CONTENTLIST
+        marc_arr(15) = SERIES
+        marc_arr(16) = CLASSNO
+        marc_arr(17) = ZHAIYAO
         Return marc_arr
     End Function
 
