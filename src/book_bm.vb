@@ -407,7 +407,7 @@ Public Class book_bm
     Public Function marc_data(ByVal kzh As String) As String
         '主体信息
         Dim leader, marcTotal, baseAddress As String '定义leader内容
-        Dim a4() As String '定义001标记内容
+        Dim a1() As String '定义001标记内容
         Dim a5() As String '005标记内容
         Dim a10() As String  '010标记内容
         Dim a100() As String  '100标记内容
@@ -422,14 +422,14 @@ Public Class book_bm
         Dim a410() As String  '410标记内容
         Dim a517e() As String  '517标记内容
         Dim a517i() As String  '517标记内容
-        Dim a605() As String  '606标记内容
+        Dim a606() As String  '606标记内容
         Dim a690() As String  '690标记内容
         Dim a701() As String  '701标记内容
         Dim a702() As String  '702标记内容
         Dim a801() As String  '801标记内容
         Dim a905() As String  '905标记内容
         '取001标记内容
-        a4 = marc.marc001(kzh)
+        a1 = marc.marc001(kzh)
         a5 = marc.marc005()
         '取010标记内容
         a10 = marc.marc010(Typed(a010.Text), Typed(b010.Text), Typed(d010.Text))
@@ -449,7 +449,7 @@ Public Class book_bm
         a410 = marc.marc410(Typed(a225.Text))
         a517e = marc.marc517(Typed(e200.Text))
         a517i = marc.marc517(Typed(i200.Text))
-        a605 = marc.marc606(d905.Text)
+        a606 = marc.marc606(d905.Text)
         a690 = marc.marc690(Typed(d905.Text))
         a701 = marc.marc701(Typed(f200.Text))
         a702 = marc.marc702(Typed(g200.Text))
@@ -491,12 +491,11 @@ Public Class book_bm
         End If
         '连接所有标记内容
         Dim value7, value3 As String
-        value3 = a4(1) & a5(1) & a10(1) & a100(1) & a101(1) & a102(1) & m200(1) & m205(1) & m210(1) & m215(1) & m225(1) & m330(1) & a410(1) & a517e(1) & a517i(1) & a605(1) & a690(1) & a701(1) & a702(1) & a801(1) & a905(1) & "@"
-        value7 = a4(0) & a5(0) & a10(0) & a100(0) & a101(0) & a102(0) & m200(0) & m205(0) & m210(0) & m215(0) & m225(0) & m330(0) & a410(0) & a517e(0) & a517i(0) & a605(0) & a690(0) & a701(0) & a702(0) & a801(0) & a905(0) & "%"
+        value3 = a1(1) & a5(1) & a10(1) & a100(1) & a101(1) & a102(1) & m200(1) & m205(1) & m210(1) & m215(1) & m225(1) & m330(1) & a410(1) & a517e(1) & a517i(1) & a606(1) & a690(1) & a701(1) & a702(1) & a801(1) & a905(1) & "@"
+        value7 = a1(0) & a5(0) & a10(0) & a100(0) & a101(0) & a102(0) & m200(0) & m205(0) & m210(0) & m215(0) & m225(0) & m330(0) & a410(0) & a517e(0) & a517i(0) & a606(0) & a690(0) & a701(0) & a702(0) & a801(0) & a905(0) & "%"
         '<------生成控制信息段------>
         Dim muci() As String
 
-        Dim value301, value302, value303 As String
         Dim vs3 As Integer
         Dim zzvalue303 As String
         Dim i As Integer
@@ -512,9 +511,6 @@ Public Class book_bm
         ' at "00010".
         For i = 1 To muci.Length - 1 Step +1
             strIDString = Me.Label21.Text
-            value301 = strIDString.Substring(0, 3).ToString.Trim
-            value302 = strIDString.Substring(3, 4).ToString.Trim
-            value303 = strIDString.Substring(7, 5).ToString.Trim
             vs3 = Val(strIDString.Substring(3, 4).ToString.Trim) + Val(strIDString.Substring(7, 5).ToString().Trim())
             zzvalue303 = Microsoft.VisualBasic.Right("00000" & vs3, 5)
             Me.Label21.Text = muci(i).Substring(0, 3).ToString.Trim + muci(i).Substring(3, 4).ToString.Trim + zzvalue303.ToString.Trim
