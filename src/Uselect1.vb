@@ -301,7 +301,7 @@ Public Class Uselect1
         '---------查询cbz cbd-----------------------
 
         Dim s010 As String = ""
-        Dim s1012 As String
+        Dim iSelect As String
         ' The converter is chosen by the first digit of the ISBN text. Any other first character
         ' leaves s010 empty.
         If Mid(Me.a010.Text, 1, 1) = "7" Then
@@ -311,9 +311,9 @@ Public Class Uselect1
             s010 = isbn13.GetDataFromhz1(Me.a010.Text)
         End If
 
-        s1012 = "select o_cbz,o_cbd from cbszd where o_ISBN='" & Replace(s010, "'", "''") & "' "
+        iSelect = "select o_cbz,o_cbd from cbszd where o_ISBN='" & Replace(s010, "'", "''") & "' "
         Dim dv1 As DataView
-        dv1 = db.RunSelectSQL(s1012)
+        dv1 = db.RunSelectSQL(iSelect)
 
 
         ' Clears both labels so a value from an earlier lookup is not passed on. When several rows

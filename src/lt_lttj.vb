@@ -304,7 +304,7 @@ Public Class lt_lttj
         ' rightmost slot. Only 1 to 7 rows are handled, and TOP 7 caps the count. With no rows
         ' nothing is drawn, and since nothing here hides the bars again, bars and dates from an
         ' earlier click stay on screen.
-        Dim a As Integer = Val(DataGridView3.RowCount)
+        Dim a As Integer = DataGridView3.RowCount
         If a = 1 Then
             st1(DataGridView3.Rows(0).Cells(0).Value, Val(DataGridView3.Rows(0).Cells(1).Value), Val(DataGridView3.Rows(0).Cells(2).Value))
         End If
